@@ -1,0 +1,50 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents キャプチャCToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents デスクトップ全体をキャプチャDToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ヘルプHToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents バージョン情報AToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 設定SToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents activationAToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents マウスカーソルもキャプチャするMToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 終了XToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Timer2 As System.Windows.Forms.Timer
+    Friend WithEvents キャプチャエリアに画像を表示するIToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents 画像を変えるCToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 画像を消すLToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 常に最前面に表示するTToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ウィンドウを透過するCToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 連続キャプチャEToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Timer3 As System.Windows.Forms.Timer
+    Friend WithEvents デスクトップ全体を連続キャプチャToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 連続キャプチャを停止SToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Timer4 As System.Windows.Forms.Timer
+    Friend WithEvents 撮影枚数ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents お気に入りサイズFToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fav0 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fav1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fav2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fav3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fav4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fav5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fav6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fav7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fav8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fav9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents favreg As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents solsaviaのウェブサイトを開くToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 待機時間ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Timer5 As System.Windows.Forms.Timer
+End Class

@@ -1,0 +1,50 @@
+Partial Class MainForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MenuStrip1 As MenuStrip
+    Friend WithEvents キャプチャCToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents デスクトップ全体をキャプチャDToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ヘルプHToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As ToolStripSeparator
+    Friend WithEvents バージョン情報AToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As ToolStripSeparator
+    Friend WithEvents 設定SToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Timer1 As Timer
+    Friend WithEvents activationAToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Panel1 As Panel
+    Friend WithEvents ToolStripMenuItem3 As ToolStripSeparator
+    Friend WithEvents マウスカーソルもキャプチャするMToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem4 As ToolStripSeparator
+    Friend WithEvents 終了XToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Timer2 As Timer
+    Friend WithEvents キャプチャエリアに画像を表示するIToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents OpenFileDialog1 As OpenFileDialog
+    Friend WithEvents ContextMenuStrip1 As ContextMenuStrip
+    Friend WithEvents 画像を変えるCToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 画像を消すLToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 常に最前面に表示するTToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ウィンドウを透過するCToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem5 As ToolStripSeparator
+    Friend WithEvents 連続キャプチャEToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Timer3 As Timer
+    Friend WithEvents デスクトップ全体を連続キャプチャToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 連続キャプチャを停止SToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Timer4 As Timer
+    Friend WithEvents 撮影枚数ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents お気に入りサイズFToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents fav0 As ToolStripMenuItem
+    Friend WithEvents fav1 As ToolStripMenuItem
+    Friend WithEvents fav2 As ToolStripMenuItem
+    Friend WithEvents fav3 As ToolStripMenuItem
+    Friend WithEvents fav4 As ToolStripMenuItem
+    Friend WithEvents fav5 As ToolStripMenuItem
+    Friend WithEvents fav6 As ToolStripMenuItem
+    Friend WithEvents fav7 As ToolStripMenuItem
+    Friend WithEvents fav8 As ToolStripMenuItem
+    Friend WithEvents fav9 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem6 As ToolStripSeparator
+    Friend WithEvents favreg As ToolStripMenuItem
+    Friend WithEvents solsaviaのウェブサイトを開くToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 待機時間ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Timer5 As Timer
+End Class

@@ -1,0 +1,39 @@
+Public Class pinreg
+    '登録ボタン
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        ' Static keeps this counter between clicks on the same form instance, and it only advances
+        ' when a default name is used, so typed names never use up a number.
+        Static n As Integer = 1
+
+        Dim mypn As String = TextBox1.Text
+        If mypn = "" Then   '名前のないときは、自動的に名前をつける
+            mypn = "ピン" & n
+            n = n + 1
+        End If
+
+        Dim lvi As New ListViewItem    '窓フォトからロケーションとサイズを取り出す
+        lvi.Text = mypn
+        ' Subitems go in the order X, Y, width, height; the pin list reads them by this position.
+        lvi.SubItems.Add(Form1.DesktopLocation.X.ToString)
+        lvi.SubItems.Add(Form1.DesktopLocation.Y.ToString)
+        lvi.SubItems.Add(Form1.Width.ToString())
+        lvi.SubItems.Add(Form1.Height.ToString())
+        'ピン画面のリストビューにリストビューアイテムを登録する
+        pin.ListView1.Items.Add(lvi)
+        Me.Close()
+    End Sub
+    'ピンの登録フォームロード時
+    Private Sub pinreg_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.Icon = My.Resources.madoico
+        ' Each load copies the main window's TopMost setting onto this dialog.
+        If Form1.TopMost = True And Me.TopMost = False Then
+            Me.TopMost = True
+        End If
+        If Form1.TopMost = False And Me.TopMost = True Then
+            Me.TopMost = False
+        End If
+        TextBox1.Clear()
+        TextBox1.Focus()
+    End Sub
+
+End Class
