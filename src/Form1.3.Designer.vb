@@ -45,11 +45,5 @@ Partial Class Form1
     Friend WithEvents fav29 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents solsaviaクラウドアカウント作成NToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 
-    Private Structure RECT
-        Public left As Integer
-        Public top As Integer
-        Public right As Integer
-        Public bottom As Integer
-    End Structure
 
 End Class

@@ -36,28 +36,10 @@ Partial Public Class Form1
     Private Shared Function ReleaseDC(ByVal hwnd As IntPtr, ByVal hdc As IntPtr) As IntPtr
     End Function
     ''' <summary>
-    ''' lpRect is filled in screen coordinates, so the window's position and size come from one
-    ''' call. A zero return leaves lpRect as it was.
-    ''' </summary>
-    <DllImport("user32.dll", EntryPoint:="GetWindowRect")> _
-    Private Shared Function GetWindowRect(ByVal hwnd As IntPtr, ByRef lpRect As RECT) As Int32
-    End Function
-    ''' <summary>
     ''' Blocks the calling thread. On the UI thread, no messages or timer ticks are handled until it
     ''' returns.
     ''' </summary>
     Public Declare Sub Sleep Lib "KERNEL32" (ByVal dwMilliseconds As Long)
-    <DllImport("user32.dll", EntryPoint:="GetForegroundWindow")> _
-    Private Shared Function GetForegroundWindow() As IntPtr
-    End Function
-    ''' <summary>
-    ''' Windows may refuse to move another process's window to the front, returning zero. Attaching
-    ''' this thread's input to the foreground window's thread is the usual way to get the call
-    ''' accepted.
-    ''' </summary>
-    <DllImport("user32.dll", EntryPoint:="SetForegroundWindow")> _
-    Private Shared Function SetForegroundWindow(ByVal hWnd As IntPtr) As Int32
-    End Function
     ''' <summary>
     ''' Returns the thread id, which AttachThreadInput needs. The process id only comes back through
     ''' lpdwProcessId.

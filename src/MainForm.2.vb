@@ -12,7 +12,7 @@ Partial Public Class MainForm
         ' The Idle handler removes itself, so it runs once, on the first idle after the form
         ' starts.
         AddHandler Application.Idle, AddressOf Application_Idle
-        Application.Run(New MainForm())
+        Application.Run(MainForm)
     End Sub
 
     Private Shared Sub Application_Idle(ByVal sender As Object, ByVal e As EventArgs)

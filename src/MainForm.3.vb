@@ -94,7 +94,7 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub 設定ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 設定ToolStripMenuItem.Click
+    Private Sub 設定ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 設定ToolStripMenuItem.Click, 設定SToolStripMenuItem.Click
         SettingsForm.ShowDialog()
         ' Disposing the default instance makes the next open create a fresh form.
         SettingsForm.Dispose()
@@ -104,7 +104,7 @@ Partial Public Class MainForm
         Call HotkeyManager.Instance.Register(Me.Handle)
     End Sub
 
-    Private Sub 終了ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 終了ToolStripMenuItem.Click
+    Private Sub 終了ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 終了ToolStripMenuItem.Click, 終了XToolStripMenuItem.Click
         ' Set before Close() so it already holds when the closing events run.
         _endFlg = True
         Me.Close()
@@ -127,12 +127,15 @@ Partial Public Class MainForm
         窓フォトコントローラCToolStripMenuItem.PerformClick()
     End Sub
 
+    ' capflag records that a capture has finished; capflg, tested by the timers, is a separate flag.
+    Dim capflag As Boolean = True
+
     Public Function getCapflag() As Boolean
-        Return capflg
+        Return capflag
     End Function
 
     Public Sub setCapflag(flag As Boolean)
-        capflg = flag
+        capflag = flag
     End Sub
 
     Private Sub Timer5_Tick(sender As Object, e As EventArgs) Handles Timer5.Tick
@@ -202,13 +205,13 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub solsaviaクラウドのサイトへアクセスToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles solsaviaクラウドのサイトへアクセスToolStripMenuItem.Click
+    Private Sub solsaviaクラウドのサイトへアクセスToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles solsaviaクラウドのサイトへアクセスToolStripMenuItem.Click, ワンタッチソフトクラウドのサイトへアクセスToolStripMenuItem.Click
 
         ExternalLauncher.Open("https://cloud.vendor.example/")
 
     End Sub
 
-    Private Sub 窓フォトとsolsaviaクラウドでできることToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 窓フォトとsolsaviaクラウドでできることToolStripMenuItem.Click
+    Private Sub 窓フォトとsolsaviaクラウドでできることToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 窓フォトとsolsaviaクラウドでできることToolStripMenuItem.Click, 窓フォトとワンタッチソフトクラウドでできることToolStripMenuItem.Click
         ExternalLauncher.Open("https://cloud.vendor.example/doc/valrevo.php")
     End Sub
 

@@ -1,4 +1,4 @@
-Partial Public Class Form1
+Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
@@ -6,27 +6,27 @@ Partial Public Class Form1
         Dim myHandle As IntPtr
         Dim myProc As Process
         Dim wHandle As IntPtr
-        Dim rect As New RECT
+        Dim rect As New NativeMethods.RECT
 
         myProc = Process.GetCurrentProcess()
         myHandle = myProc.MainWindowHandle  '窓フォトのウィンドウハンドルを取得
 
         ' This is refreshed on every tick because the form's handle changes whenever the window is
         ' recreated, for example after ShowInTaskbar is set.
-        dummy.Label1.Text = Me.Handle
+        AppStateStore.WindowHandle = Me.Handle
 
         If activationAToolStripMenuItem.Checked = True Then 'アクティブウィンドウに追尾する場合
 
-            wHandle = GetForegroundWindow() 'アクティブウィンドウのハンドルを取得
+            wHandle = NativeMethods.GetForegroundWindow() 'アクティブウィンドウのハンドルを取得
 
-            ' The form's own handle is compared in string form through dummy.Label1, along with
+            ' The form's own handle is compared in string form through AppStateStore.WindowHandle, along with
             ' the controller, pin and move-helper windows and a zero handle. Without this the
             ' frame would jump onto its own helper windows whenever one of them became active.
-            If dummy.Label1.Text.ToString <> wHandle.ToString And contr.Handle.ToString <> wHandle.ToString And pin.Handle.ToString <> wHandle.ToString And moveWindow.Handle.ToString <> wHandle.ToString And wHandle <> IntPtr.Zero Then
+            If AppStateStore.WindowHandle.ToString <> wHandle.ToString And ControlPanelForm.Handle.ToString <> wHandle.ToString And PinListForm.Handle.ToString <> wHandle.ToString And MoveResizeHandleForm.Handle.ToString <> wHandle.ToString And wHandle <> IntPtr.Zero Then
 
                 ' GetWindowRect returns screen coordinates of the whole window, including its
                 ' frame.
-                GetWindowRect(wHandle, rect)
+                NativeMethods.GetWindowRect(wHandle, rect)
 
                 ' Windows whose left or top edge is at 0 or negative are never followed, so a
                 ' window at the screen origin or on a monitor left of or above the primary one is
@@ -41,28 +41,21 @@ Partial Public Class Form1
                     Dim mlr As Integer = Me.Left - Me.PointToScreen(Panel1.Location).X
                     Dim mup As Integer = MenuStrip1.Height
 
-                    If setload("setmode") = 1 Then
+                    If SettingsManager.Instance.GetValue("setmode") = 1 Then
                         ' Mode 1 lines Panel1 up with the target window. Adding mub and mlr pulls
                         ' the outer frame up and left by the caption and border. Subtracting mlr
                         ' twice widens it by both side borders. movex, movey, movew and moveh are
                         ' extra user margins.
-                        SetDesktopBounds(rect.left + mlr - setintload("movex"), rect.top + mub - setintload("movey"), rect.right - (mlr * 2) - rect.left + (setintload("movex") + setintload("movew")), (rect.bottom - rect.top) - mub - mlr + (setintload("movey") + setintload("moveh"))) 'アクティブウィンドウのサイズに
-                    ElseIf setload("setmode") = "2" Then
+                        SetDesktopBounds(rect.left + mlr - SettingsManager.Instance.GetIntValue("movex"), rect.top + mub - SettingsManager.Instance.GetIntValue("movey"), rect.right - (mlr * 2) - rect.left + (SettingsManager.Instance.GetIntValue("movex") + SettingsManager.Instance.GetIntValue("movew")), (rect.bottom - rect.top) - mub - mlr + (SettingsManager.Instance.GetIntValue("movey") + SettingsManager.Instance.GetIntValue("moveh"))) 'アクティブウィンドウのサイズに
+                    ElseIf SettingsManager.Instance.GetValue("setmode") = "2" Then
                         ' Mode 2 lines the outer frame up with the target's edges and raises the
                         ' top by the menu strip height, so the menu bar sits above the target.
-                        SetDesktopBounds(rect.left - setintload("movex"), rect.top - mup + setintload("movey"), rect.right - rect.left + (setintload("movex") + setintload("movew")), rect.bottom - rect.top + mup + (setintload("movey") + setintload("moveh"))) 'アクティブウィンドウのサイズに(メニュー含)
+                        SetDesktopBounds(rect.left - SettingsManager.Instance.GetIntValue("movex"), rect.top - mup + SettingsManager.Instance.GetIntValue("movey"), rect.right - rect.left + (SettingsManager.Instance.GetIntValue("movex") + SettingsManager.Instance.GetIntValue("movew")), rect.bottom - rect.top + mup + (SettingsManager.Instance.GetIntValue("movey") + SettingsManager.Instance.GetIntValue("moveh"))) 'アクティブウィンドウのサイズに(メニュー含)
                     End If
                 End If
             End If
         End If
     End Sub
-
-    Private Sub 終了XToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 終了XToolStripMenuItem.Click
-        ' The flag is set before Close, so it is already true when the closing events run.
-        endFlg = True
-        Me.Close()
-    End Sub
-
 
     ''' <summary>
     ''' mousePoint is shared by the picture and Panel2 drags. It holds the grab point in the
@@ -153,9 +146,9 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ウィンドウを透過するCToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ウィンドウを透過するCToolStripMenuItem.Click
-        sct.ShowDialog()
+        OpacitySettingForm.ShowDialog()
         ' The dialog is disposed after each modal show, so its state is not kept between openings.
-        sct.Dispose()
+        OpacitySettingForm.Dispose()
     End Sub
 
 
@@ -168,7 +161,7 @@ Partial Public Class Form1
         Timer3.Enabled = True
         ' The interval must be a whole number of at least 1 ms, because the Interval setter
         ' rejects smaller values. The start handler only checks that the setting is not empty.
-        Timer3.Interval = setload("renzokukankaku") '連続キャプチャの撮影間隔でタイマーを設定
+        Timer3.Interval = SettingsManager.Instance.GetValue("renzokukankaku") '連続キャプチャの撮影間隔でタイマーを設定
         Timer3.Start()
 
         連続キャプチャを停止TToolStripMenuItem.Visible = True
@@ -180,7 +173,7 @@ Partial Public Class Form1
 
         ' Each run restarts numbering from the saved start number, not from where the last run
         ' stopped.
-        filename = CInt(setload("renban"))  '連番の開始番号をセット
+        filename = CInt(SettingsManager.Instance.GetValue("renban"))  '連番の開始番号をセット
         nokori = 1                   '連続キャプチャの残りの枚数
         nokorikekka = 0              '連続キャプチャの残りの枚数
 
@@ -198,16 +191,16 @@ Partial Public Class Form1
     Private Sub 連続キャプチャEToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 連続キャプチャEToolStripMenuItem.Click
 
 
-        If setload("renzokufolder") = "" Then
+        If SettingsManager.Instance.GetValue("renzokufolder") = "" Then
             MessageBox.Show("「保存先フォルダ」が設定されていないため、連続キャプチャを実行できません。", "窓フォト", MessageBoxButtons.OK, MessageBoxIcon.Error)
             'キャンセル
-        ElseIf setload("renzokukankaku") = "" Then
+        ElseIf SettingsManager.Instance.GetValue("renzokukankaku") = "" Then
             MessageBox.Show("「連続キャプチャの撮影間隔」が設定されていないため、連続キャプチャを実行できません。", "窓フォト", MessageBoxButtons.OK, MessageBoxIcon.Error)
             'キャンセル
-        ElseIf setload("renzokukaisu") = "" Then
+        ElseIf SettingsManager.Instance.GetValue("renzokukaisu") = "" Then
             MessageBox.Show("「連続キャプチャの撮影回数」が設定されていないためため、連続キャプチャを実行できません。", "窓フォト", MessageBoxButtons.OK, MessageBoxIcon.Error)
-        ElseIf setload("renban") > 1000000 - setload("renzokukaisu") Then
-            Dim err As String = 1000000 - setload("renzokukaisu")
+        ElseIf SettingsManager.Instance.GetValue("renban") > 1000000 - SettingsManager.Instance.GetValue("renzokukaisu") Then
+            Dim err As String = 1000000 - SettingsManager.Instance.GetValue("renzokukaisu")
             MessageBox.Show("「連番の開始番号」は、「連続キャプチャの撮影回数」を許容する数値にしてください。" + vbCrLf + _
                             "今回の場合 " + CStr(err) + " 以下で設定してください。", "窓フォト", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 'キャンセル
@@ -216,7 +209,7 @@ Partial Public Class Form1
             ' The grid is drawn before the confirmation, so it is visible while the user decides.
             griddraw(0, 1)                      'グリッド描画処理(グリッド線を表示)
 
-            If setload("rdialog") = 1 Then
+            If SettingsManager.Instance.GetValue("rdialog") = 1 Then
 
                 Dim result As DialogResult = MessageBox.Show("連続キャプチャを開始してもよろしいですか？", "窓フォト", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
                 If result = DialogResult.No Then
@@ -228,7 +221,7 @@ Partial Public Class Form1
                 ElseIf result = DialogResult.Yes Then
                     'Yes
 
-                    If setload("renkaku") = 1 Then
+                    If SettingsManager.Instance.GetValue("renkaku") = 1 Then
                         renzokuset.ShowDialog()
                     End If
 
@@ -240,7 +233,7 @@ Partial Public Class Form1
                     ' again mid-run does not reset the file number.
                     If Timer3.Enabled = False Then
                         Timer7.Enabled = True
-                        Timer7.Interval = CInt(setload("renwaittime")) '呼び出し遅延設定値を適用
+                        Timer7.Interval = CInt(SettingsManager.Instance.GetValue("renwaittime")) '呼び出し遅延設定値を適用
                         Timer7.Start()
                     End If
                 End If
@@ -248,16 +241,16 @@ Partial Public Class Form1
 
 
             ' A setting that is neither 0 nor 1 matches neither branch, and nothing starts.
-            If setload("rdialog") = 0 Then
+            If SettingsManager.Instance.GetValue("rdialog") = 0 Then
 
-                If setload("renkaku") = 1 Then
+                If SettingsManager.Instance.GetValue("renkaku") = 1 Then
                     renzokuset.ShowDialog()
                 End If
                 renzokuset.Dispose()
 
                 If Timer3.Enabled = False Then
                     Timer7.Enabled = True
-                    Timer7.Interval = CInt(setload("renwaittime")) '呼び出し遅延設定値を適用
+                    Timer7.Interval = CInt(SettingsManager.Instance.GetValue("renwaittime")) '呼び出し遅延設定値を適用
                     Timer7.Start()
                 End If
             End If
@@ -281,12 +274,12 @@ Partial Public Class Form1
         ' When renkei is 1, the next free number is saved as the new start, so the next run
         ' continues the sequence. When it is 0, the counter goes back to the saved start and the
         ' next run overwrites from there.
-        If setload("renkei") = 1 Then
-            setwrite("renban", filename) '連番の開始番号をセット
+        If SettingsManager.Instance.GetValue("renkei") = 1 Then
+            SettingsManager.Instance.SetValue("renban", filename) '連番の開始番号をセット
         End If
 
-        If setload("renkei") = 0 Then
-            filename = CInt(setload("renban")) '連番の開始番号をセット
+        If SettingsManager.Instance.GetValue("renkei") = 0 Then
+            filename = CInt(SettingsManager.Instance.GetValue("renban")) '連番の開始番号をセット
         End If
 
         連続キャプチャを停止SToolStripMenuItem.Visible = False
@@ -297,19 +290,19 @@ Partial Public Class Form1
         Me.ShowInTaskbar = True
         Me.WindowState = FormWindowState.Normal
         ' The setting is in tenths. For example, 8 gives an opacity of 0.8.
-        Me.Opacity = (setload("sct") / 10) 'カレントのトランスぺアレンシーを再適用
+        Me.Opacity = (SettingsManager.Instance.GetValue("sct") / 10) 'カレントのトランスぺアレンシーを再適用
 
         '全ダイアログをカレント設定で復元
         If 窓フォトコントローラCToolStripMenuItem.Checked = True Then
-            contr.Show()
+            ControlPanelForm.Show()
         End If
 
         If ピンPToolStripMenuItem.Checked = True Then
-            pin.Show()
+            PinListForm.Show()
         End If
 
         If 位置サイズ変更補助ボタンVToolStripMenuItem.Checked = True Then
-            moveWindow.Show()
+            MoveResizeHandleForm.Show()
         End If
 
         撮影枚数ToolStripMenuItem.Visible = False
@@ -318,12 +311,12 @@ Partial Public Class Form1
         ' The grid is removed before the GIF dialog opens.
         griddraw(0, 0)                      'グリッド描画処理(グリッド線を削除)
         '----------'GIF作成
-        If setload("gifw") = 1 Then
+        If SettingsManager.Instance.GetValue("gifw") = 1 Then
 
             ' The GIF window is given the same folder the numbered files were written to.
-            makeGifWindow.TextBox1.Text = setload("renzokufolder")
-            makeGifWindow.ShowDialog()
-            makeGifWindow.Dispose()
+            AnimatedGifForm.TextBox1.Text = SettingsManager.Instance.GetValue("renzokufolder")
+            AnimatedGifForm.ShowDialog()
+            AnimatedGifForm.Dispose()
         End If
     End Sub
 
@@ -334,7 +327,7 @@ Partial Public Class Form1
     Private Sub Timer8_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer8.Tick
 
         Timer4.Enabled = True
-        Timer4.Interval = setload("renzokukankaku") '連続キャプチャの撮影間隔でタイマーを設定
+        Timer4.Interval = SettingsManager.Instance.GetValue("renzokukankaku") '連続キャプチャの撮影間隔でタイマーを設定
         Timer4.Start()
 
         連続キャプチャを停止TToolStripMenuItem.Visible = True
@@ -343,7 +336,7 @@ Partial Public Class Form1
 
         キャプチャCToolStripMenuItem.Enabled = False
 
-        filename = CInt(setload("renban"))  '連番の開始番号をセット
+        filename = CInt(SettingsManager.Instance.GetValue("renban"))  '連番の開始番号をセット
         nokori = 1                   '連続キャプチャの残りの枚数
         nokorikekka = 0              '連続キャプチャの残りの枚数
 
@@ -360,23 +353,23 @@ Partial Public Class Form1
     Private Sub デスクトップ全体を連続キャプチャToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles デスクトップ全体を連続キャプチャToolStripMenuItem.Click
 
 
-        If setload("renzokufolder") = "" Then
+        If SettingsManager.Instance.GetValue("renzokufolder") = "" Then
             MessageBox.Show("「保存先フォルダ」が設定されていないため、連続キャプチャを実行できません。", "窓フォト", MessageBoxButtons.OK, MessageBoxIcon.Error)
             'キャンセル
-        ElseIf setload("renzokukankaku") = "" Then
+        ElseIf SettingsManager.Instance.GetValue("renzokukankaku") = "" Then
             MessageBox.Show("「連続キャプチャの撮影間隔」が設定されていないため、連続キャプチャを実行できません。", "窓フォト", MessageBoxButtons.OK, MessageBoxIcon.Error)
             'キャンセル
-        ElseIf setload("renzokukaisu") = "" Then
+        ElseIf SettingsManager.Instance.GetValue("renzokukaisu") = "" Then
             MessageBox.Show("「連続キャプチャの撮影回数」が設定されていないためため、連続キャプチャを実行できません。", "窓フォト", MessageBoxButtons.OK, MessageBoxIcon.Error)
-        ElseIf setload("renban") > 1000000 - setload("renzokukaisu") Then
-            Dim err As String = 1000000 - setload("renzokukaisu")
+        ElseIf SettingsManager.Instance.GetValue("renban") > 1000000 - SettingsManager.Instance.GetValue("renzokukaisu") Then
+            Dim err As String = 1000000 - SettingsManager.Instance.GetValue("renzokukaisu")
             MessageBox.Show("「連番の開始番号」は、「連続キャプチャの撮影回数」を許容する数値にしてください。" + vbCrLf + _
                             "今回の場合 " + CStr(err) + " 以下で設定してください。", "窓フォト", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 'キャンセル
         Else
             griddraw(0, 1)                      'グリッド描画処理(グリッド線を表示)
 
-                        If setload("rdialog") = 1 Then
+                        If SettingsManager.Instance.GetValue("rdialog") = 1 Then
                             Dim result As DialogResult = MessageBox.Show("連続キャプチャを開始してもよろしいですか？", "窓フォト", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
                             If result = DialogResult.No Then
 
@@ -384,7 +377,7 @@ Partial Public Class Form1
 
                 ElseIf result = DialogResult.Yes Then
                     'Yes
-                    If setload("renkaku") = 1 Then
+                    If SettingsManager.Instance.GetValue("renkaku") = 1 Then
                         renzokuset.ShowDialog()
                     End If
                     renzokuset.Dispose()
@@ -392,21 +385,21 @@ Partial Public Class Form1
                     If Timer4.Enabled = False Then
                         Timer8.Enabled = True
                         ' The setting string is converted to an integer implicitly on assignment.
-                        Timer8.Interval = setload("renwaittime") '呼び出し遅延設定値を適用
+                        Timer8.Interval = SettingsManager.Instance.GetValue("renwaittime") '呼び出し遅延設定値を適用
                         Timer8.Start()
                     End If
                 End If
             End If
 
 
-            If setload("rdialog") = 0 Then
-                If setload("renkaku") = 1 Then
+            If SettingsManager.Instance.GetValue("rdialog") = 0 Then
+                If SettingsManager.Instance.GetValue("renkaku") = 1 Then
                     renzokuset.ShowDialog()
                 End If
                 renzokuset.Dispose()
                 If Timer4.Enabled = False Then
                     Timer8.Enabled = True
-                    Timer8.Interval = setload("renwaittime") '呼び出し遅延設定値を適用
+                    Timer8.Interval = SettingsManager.Instance.GetValue("renwaittime") '呼び出し遅延設定値を適用
                     Timer8.Start()
                 End If
             End If
@@ -426,243 +419,243 @@ Partial Public Class Form1
     ''' are not checked. The size is applied before the location.
     ''' </summary>
     Private Sub fav0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fav0.Click
-        If setintload("favsize0Width") <> 0 Then
-            Me.Width = setintload("favsize0Width")
-            Me.Height = setintload("favsize0height")
-            Me.SetDesktopLocation(setintload("favpos0x"), setintload("favpos0y"))
+        If SettingsManager.Instance.GetIntValue("favsize0Width") <> 0 Then
+            Me.Width = SettingsManager.Instance.GetIntValue("favsize0Width")
+            Me.Height = SettingsManager.Instance.GetIntValue("favsize0height")
+            Me.SetDesktopLocation(SettingsManager.Instance.GetIntValue("favpos0x"), SettingsManager.Instance.GetIntValue("favpos0y"))
         End If
     End Sub
 
     Private Sub fav1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fav1.Click
-        If setintload("favsize1Width") <> 0 Then
-            Me.Width = setintload("favsize1Width")
-            Me.Height = setintload("favsize1height")
-            Me.SetDesktopLocation(setintload("favpos1x"), setintload("favpos1y"))
+        If SettingsManager.Instance.GetIntValue("favsize1Width") <> 0 Then
+            Me.Width = SettingsManager.Instance.GetIntValue("favsize1Width")
+            Me.Height = SettingsManager.Instance.GetIntValue("favsize1height")
+            Me.SetDesktopLocation(SettingsManager.Instance.GetIntValue("favpos1x"), SettingsManager.Instance.GetIntValue("favpos1y"))
         End If
     End Sub
 
     Private Sub fav2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fav2.Click
-        If setintload("favsize2Width") <> 0 Then
-            Me.Width = setintload("favsize2Width")
-            Me.Height = setintload("favsize2height")
-            Me.SetDesktopLocation(setintload("favpos2x"), setintload("favpos2y"))
+        If SettingsManager.Instance.GetIntValue("favsize2Width") <> 0 Then
+            Me.Width = SettingsManager.Instance.GetIntValue("favsize2Width")
+            Me.Height = SettingsManager.Instance.GetIntValue("favsize2height")
+            Me.SetDesktopLocation(SettingsManager.Instance.GetIntValue("favpos2x"), SettingsManager.Instance.GetIntValue("favpos2y"))
         End If
     End Sub
 
     Private Sub fav3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fav3.Click
-        If setintload("favsize3Width") <> 0 Then
-            Me.Width = setintload("favsize3Width")
-            Me.Height = setintload("favsize3height")
-            Me.SetDesktopLocation(setintload("favpos3x"), setintload("favpos3y"))
+        If SettingsManager.Instance.GetIntValue("favsize3Width") <> 0 Then
+            Me.Width = SettingsManager.Instance.GetIntValue("favsize3Width")
+            Me.Height = SettingsManager.Instance.GetIntValue("favsize3height")
+            Me.SetDesktopLocation(SettingsManager.Instance.GetIntValue("favpos3x"), SettingsManager.Instance.GetIntValue("favpos3y"))
         End If
     End Sub
 
     Private Sub fav4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fav4.Click
-        If setintload("favsize4Width") <> 0 Then
-            Me.Width = setintload("favsize4Width")
-            Me.Height = setintload("favsize4height")
-            Me.SetDesktopLocation(setintload("favpos4x"), setintload("favpos4y"))
+        If SettingsManager.Instance.GetIntValue("favsize4Width") <> 0 Then
+            Me.Width = SettingsManager.Instance.GetIntValue("favsize4Width")
+            Me.Height = SettingsManager.Instance.GetIntValue("favsize4height")
+            Me.SetDesktopLocation(SettingsManager.Instance.GetIntValue("favpos4x"), SettingsManager.Instance.GetIntValue("favpos4y"))
         End If
     End Sub
 
     Private Sub fav5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fav5.Click
-        If setintload("favsize5Width") <> 0 Then
-            Me.Width = setintload("favsize5Width")
-            Me.Height = setintload("favsize5height")
-            Me.SetDesktopLocation(setintload("favpos5x"), setintload("favpos5y"))
+        If SettingsManager.Instance.GetIntValue("favsize5Width") <> 0 Then
+            Me.Width = SettingsManager.Instance.GetIntValue("favsize5Width")
+            Me.Height = SettingsManager.Instance.GetIntValue("favsize5height")
+            Me.SetDesktopLocation(SettingsManager.Instance.GetIntValue("favpos5x"), SettingsManager.Instance.GetIntValue("favpos5y"))
         End If
     End Sub
 
     Private Sub fav6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fav6.Click
-        If setintload("favsize6Width") <> 0 Then
-            Me.Width = setintload("favsize6Width")
-            Me.Height = setintload("favsize6height")
-            Me.SetDesktopLocation(setintload("favpos6x"), setintload("favpos6y"))
+        If SettingsManager.Instance.GetIntValue("favsize6Width") <> 0 Then
+            Me.Width = SettingsManager.Instance.GetIntValue("favsize6Width")
+            Me.Height = SettingsManager.Instance.GetIntValue("favsize6height")
+            Me.SetDesktopLocation(SettingsManager.Instance.GetIntValue("favpos6x"), SettingsManager.Instance.GetIntValue("favpos6y"))
         End If
     End Sub
 
     Private Sub fav7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fav7.Click
-        If setintload("favsize7Width") <> 0 Then
-            Me.Width = setintload("favsize7Width")
-            Me.Height = setintload("favsize7height")
-            Me.SetDesktopLocation(setintload("favpos7x"), setintload("favpos7y"))
+        If SettingsManager.Instance.GetIntValue("favsize7Width") <> 0 Then
+            Me.Width = SettingsManager.Instance.GetIntValue("favsize7Width")
+            Me.Height = SettingsManager.Instance.GetIntValue("favsize7height")
+            Me.SetDesktopLocation(SettingsManager.Instance.GetIntValue("favpos7x"), SettingsManager.Instance.GetIntValue("favpos7y"))
         End If
     End Sub
 
     Private Sub fav8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fav8.Click
-        If setintload("favsize8Width") <> 0 Then
-            Me.Width = setintload("favsize8Width")
-            Me.Height = setintload("favsize8height")
-            Me.SetDesktopLocation(setintload("favpos8x"), setintload("favpos8y"))
+        If SettingsManager.Instance.GetIntValue("favsize8Width") <> 0 Then
+            Me.Width = SettingsManager.Instance.GetIntValue("favsize8Width")
+            Me.Height = SettingsManager.Instance.GetIntValue("favsize8height")
+            Me.SetDesktopLocation(SettingsManager.Instance.GetIntValue("favpos8x"), SettingsManager.Instance.GetIntValue("favpos8y"))
         End If
     End Sub
 
     Private Sub fav9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fav9.Click
-        If setintload("favsize9Width") <> 0 Then
-            Me.Width = setintload("favsize9Width")
-            Me.Height = setintload("favsize9height")
-            Me.SetDesktopLocation(setintload("favpos9x"), setintload("favpos9y"))
+        If SettingsManager.Instance.GetIntValue("favsize9Width") <> 0 Then
+            Me.Width = SettingsManager.Instance.GetIntValue("favsize9Width")
+            Me.Height = SettingsManager.Instance.GetIntValue("favsize9height")
+            Me.SetDesktopLocation(SettingsManager.Instance.GetIntValue("favpos9x"), SettingsManager.Instance.GetIntValue("favpos9y"))
         End If
     End Sub
 
     Private Sub fav10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fav10.Click
-        If setintload("favsize10Width") <> 0 Then
-            Me.Width = setintload("favsize10Width")
-            Me.Height = setintload("favsize10height")
-            Me.SetDesktopLocation(setintload("favpos10x"), setintload("favpos10y"))
+        If SettingsManager.Instance.GetIntValue("favsize10Width") <> 0 Then
+            Me.Width = SettingsManager.Instance.GetIntValue("favsize10Width")
+            Me.Height = SettingsManager.Instance.GetIntValue("favsize10height")
+            Me.SetDesktopLocation(SettingsManager.Instance.GetIntValue("favpos10x"), SettingsManager.Instance.GetIntValue("favpos10y"))
         End If
     End Sub
 
     Private Sub fav11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fav11.Click
-        If setintload("favsize11Width") <> 0 Then
-            Me.Width = setintload("favsize11Width")
-            Me.Height = setintload("favsize11height")
-            Me.SetDesktopLocation(setintload("favpos11x"), setintload("favpos11y"))
+        If SettingsManager.Instance.GetIntValue("favsize11Width") <> 0 Then
+            Me.Width = SettingsManager.Instance.GetIntValue("favsize11Width")
+            Me.Height = SettingsManager.Instance.GetIntValue("favsize11height")
+            Me.SetDesktopLocation(SettingsManager.Instance.GetIntValue("favpos11x"), SettingsManager.Instance.GetIntValue("favpos11y"))
         End If
     End Sub
 
     Private Sub fav12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fav12.Click
-        If setintload("favsize12Width") <> 0 Then
-            Me.Width = setintload("favsize12Width")
-            Me.Height = setintload("favsize12height")
-            Me.SetDesktopLocation(setintload("favpos12x"), setintload("favpos12y"))
+        If SettingsManager.Instance.GetIntValue("favsize12Width") <> 0 Then
+            Me.Width = SettingsManager.Instance.GetIntValue("favsize12Width")
+            Me.Height = SettingsManager.Instance.GetIntValue("favsize12height")
+            Me.SetDesktopLocation(SettingsManager.Instance.GetIntValue("favpos12x"), SettingsManager.Instance.GetIntValue("favpos12y"))
         End If
 
     End Sub
 
     Private Sub fav13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fav13.Click
-        If setintload("favsize13Width") <> 0 Then
-            Me.Width = setintload("favsize13Width")
-            Me.Height = setintload("favsize13height")
-            Me.SetDesktopLocation(setintload("favpos13x"), setintload("favpos13y"))
+        If SettingsManager.Instance.GetIntValue("favsize13Width") <> 0 Then
+            Me.Width = SettingsManager.Instance.GetIntValue("favsize13Width")
+            Me.Height = SettingsManager.Instance.GetIntValue("favsize13height")
+            Me.SetDesktopLocation(SettingsManager.Instance.GetIntValue("favpos13x"), SettingsManager.Instance.GetIntValue("favpos13y"))
         End If
     End Sub
 
     Private Sub fav14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fav14.Click
-        If setintload("favsize14Width") <> 0 Then
-            Me.Width = setintload("favsize14Width")
-            Me.Height = setintload("favsize14height")
-            Me.SetDesktopLocation(setintload("favpos14x"), setintload("favpos14y"))
+        If SettingsManager.Instance.GetIntValue("favsize14Width") <> 0 Then
+            Me.Width = SettingsManager.Instance.GetIntValue("favsize14Width")
+            Me.Height = SettingsManager.Instance.GetIntValue("favsize14height")
+            Me.SetDesktopLocation(SettingsManager.Instance.GetIntValue("favpos14x"), SettingsManager.Instance.GetIntValue("favpos14y"))
         End If
     End Sub
 
     Private Sub fav15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fav15.Click
-        If setintload("favsize15Width") <> 0 Then
-            Me.Width = setintload("favsize15Width")
-            Me.Height = setintload("favsize15height")
-            Me.SetDesktopLocation(setintload("favpos15x"), setintload("favpos15y"))
+        If SettingsManager.Instance.GetIntValue("favsize15Width") <> 0 Then
+            Me.Width = SettingsManager.Instance.GetIntValue("favsize15Width")
+            Me.Height = SettingsManager.Instance.GetIntValue("favsize15height")
+            Me.SetDesktopLocation(SettingsManager.Instance.GetIntValue("favpos15x"), SettingsManager.Instance.GetIntValue("favpos15y"))
         End If
     End Sub
 
     Private Sub fav16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fav16.Click
-        If setintload("favsize16Width") <> 0 Then
-            Me.Width = setintload("favsize16Width")
-            Me.Height = setintload("favsize16height")
-            Me.SetDesktopLocation(setintload("favpos16x"), setintload("favpos16y"))
+        If SettingsManager.Instance.GetIntValue("favsize16Width") <> 0 Then
+            Me.Width = SettingsManager.Instance.GetIntValue("favsize16Width")
+            Me.Height = SettingsManager.Instance.GetIntValue("favsize16height")
+            Me.SetDesktopLocation(SettingsManager.Instance.GetIntValue("favpos16x"), SettingsManager.Instance.GetIntValue("favpos16y"))
         End If
     End Sub
 
     Private Sub fav17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fav17.Click
-        If setintload("favsize17Width") <> 0 Then
-            Me.Width = setintload("favsize17Width")
-            Me.Height = setintload("favsize17height")
-            Me.SetDesktopLocation(setintload("favpos17x"), setintload("favpos17y"))
+        If SettingsManager.Instance.GetIntValue("favsize17Width") <> 0 Then
+            Me.Width = SettingsManager.Instance.GetIntValue("favsize17Width")
+            Me.Height = SettingsManager.Instance.GetIntValue("favsize17height")
+            Me.SetDesktopLocation(SettingsManager.Instance.GetIntValue("favpos17x"), SettingsManager.Instance.GetIntValue("favpos17y"))
         End If
     End Sub
 
     Private Sub fav18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fav18.Click
-        If setintload("favsize18Width") <> 0 Then
-            Me.Width = setintload("favsize18Width")
-            Me.Height = setintload("favsize18height")
-            Me.SetDesktopLocation(setintload("favpos18x"), setintload("favpos18y"))
+        If SettingsManager.Instance.GetIntValue("favsize18Width") <> 0 Then
+            Me.Width = SettingsManager.Instance.GetIntValue("favsize18Width")
+            Me.Height = SettingsManager.Instance.GetIntValue("favsize18height")
+            Me.SetDesktopLocation(SettingsManager.Instance.GetIntValue("favpos18x"), SettingsManager.Instance.GetIntValue("favpos18y"))
         End If
     End Sub
 
     Private Sub fav19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fav19.Click
-        If setintload("favsize19Width") <> 0 Then
-            Me.Width = setintload("favsize19Width")
-            Me.Height = setintload("favsize19height")
-            Me.SetDesktopLocation(setintload("favpos19x"), setintload("favpos19y"))
+        If SettingsManager.Instance.GetIntValue("favsize19Width") <> 0 Then
+            Me.Width = SettingsManager.Instance.GetIntValue("favsize19Width")
+            Me.Height = SettingsManager.Instance.GetIntValue("favsize19height")
+            Me.SetDesktopLocation(SettingsManager.Instance.GetIntValue("favpos19x"), SettingsManager.Instance.GetIntValue("favpos19y"))
         End If
     End Sub
 
     Private Sub fav20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fav20.Click
-        If setintload("favsize20Width") <> 0 Then
-            Me.Width = setintload("favsize20Width")
-            Me.Height = setintload("favsize20height")
-            Me.SetDesktopLocation(setintload("favpos20x"), setintload("favpos20y"))
+        If SettingsManager.Instance.GetIntValue("favsize20Width") <> 0 Then
+            Me.Width = SettingsManager.Instance.GetIntValue("favsize20Width")
+            Me.Height = SettingsManager.Instance.GetIntValue("favsize20height")
+            Me.SetDesktopLocation(SettingsManager.Instance.GetIntValue("favpos20x"), SettingsManager.Instance.GetIntValue("favpos20y"))
         End If
     End Sub
 
     Private Sub fav21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fav21.Click
-        If setintload("favsize21Width") <> 0 Then
-            Me.Width = setintload("favsize21Width")
-            Me.Height = setintload("favsize21height")
-            Me.SetDesktopLocation(setintload("favpos21x"), setintload("favpos21y"))
+        If SettingsManager.Instance.GetIntValue("favsize21Width") <> 0 Then
+            Me.Width = SettingsManager.Instance.GetIntValue("favsize21Width")
+            Me.Height = SettingsManager.Instance.GetIntValue("favsize21height")
+            Me.SetDesktopLocation(SettingsManager.Instance.GetIntValue("favpos21x"), SettingsManager.Instance.GetIntValue("favpos21y"))
         End If
     End Sub
 
     Private Sub fav22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fav22.Click
-        If setintload("favsize22Width") <> 0 Then
-            Me.Width = setintload("favsize22Width")
-            Me.Height = setintload("favsize22height")
-            Me.SetDesktopLocation(setintload("favpos22x"), setintload("favpos22y"))
+        If SettingsManager.Instance.GetIntValue("favsize22Width") <> 0 Then
+            Me.Width = SettingsManager.Instance.GetIntValue("favsize22Width")
+            Me.Height = SettingsManager.Instance.GetIntValue("favsize22height")
+            Me.SetDesktopLocation(SettingsManager.Instance.GetIntValue("favpos22x"), SettingsManager.Instance.GetIntValue("favpos22y"))
         End If
     End Sub
 
     Private Sub fav23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fav23.Click
-        If setintload("favsize23Width") <> 0 Then
-            Me.Width = setintload("favsize23Width")
-            Me.Height = setintload("favsize23height")
-            Me.SetDesktopLocation(setintload("favpos23x"), setintload("favpos23y"))
+        If SettingsManager.Instance.GetIntValue("favsize23Width") <> 0 Then
+            Me.Width = SettingsManager.Instance.GetIntValue("favsize23Width")
+            Me.Height = SettingsManager.Instance.GetIntValue("favsize23height")
+            Me.SetDesktopLocation(SettingsManager.Instance.GetIntValue("favpos23x"), SettingsManager.Instance.GetIntValue("favpos23y"))
         End If
     End Sub
 
     Private Sub fav24_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fav24.Click
-        If setintload("favsize24Width") <> 0 Then
-            Me.Width = setintload("favsize24Width")
-            Me.Height = setintload("favsize24height")
-            Me.SetDesktopLocation(setintload("favpos24x"), setintload("favpos24y"))
+        If SettingsManager.Instance.GetIntValue("favsize24Width") <> 0 Then
+            Me.Width = SettingsManager.Instance.GetIntValue("favsize24Width")
+            Me.Height = SettingsManager.Instance.GetIntValue("favsize24height")
+            Me.SetDesktopLocation(SettingsManager.Instance.GetIntValue("favpos24x"), SettingsManager.Instance.GetIntValue("favpos24y"))
         End If
     End Sub
 
     Private Sub fav25_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fav25.Click
-        If setintload("favsize25Width") <> 0 Then
-            Me.Width = setintload("favsize25Width")
-            Me.Height = setintload("favsize25height")
-            Me.SetDesktopLocation(setintload("favpos25x"), setintload("favpos25y"))
+        If SettingsManager.Instance.GetIntValue("favsize25Width") <> 0 Then
+            Me.Width = SettingsManager.Instance.GetIntValue("favsize25Width")
+            Me.Height = SettingsManager.Instance.GetIntValue("favsize25height")
+            Me.SetDesktopLocation(SettingsManager.Instance.GetIntValue("favpos25x"), SettingsManager.Instance.GetIntValue("favpos25y"))
         End If
     End Sub
 
     Private Sub fav26_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fav26.Click
-        If setintload("favsize26Width") <> 0 Then
-            Me.Width = setintload("favsize26Width")
-            Me.Height = setintload("favsize26height")
-            Me.SetDesktopLocation(setintload("favpos26x"), setintload("favpos26y"))
+        If SettingsManager.Instance.GetIntValue("favsize26Width") <> 0 Then
+            Me.Width = SettingsManager.Instance.GetIntValue("favsize26Width")
+            Me.Height = SettingsManager.Instance.GetIntValue("favsize26height")
+            Me.SetDesktopLocation(SettingsManager.Instance.GetIntValue("favpos26x"), SettingsManager.Instance.GetIntValue("favpos26y"))
         End If
     End Sub
 
     Private Sub fav27_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fav27.Click
-        If setintload("favsize27Width") <> 0 Then
-            Me.Width = setintload("favsize27Width")
-            Me.Height = setintload("favsize27height")
-            Me.SetDesktopLocation(setintload("favpos27x"), setintload("favpos27y"))
+        If SettingsManager.Instance.GetIntValue("favsize27Width") <> 0 Then
+            Me.Width = SettingsManager.Instance.GetIntValue("favsize27Width")
+            Me.Height = SettingsManager.Instance.GetIntValue("favsize27height")
+            Me.SetDesktopLocation(SettingsManager.Instance.GetIntValue("favpos27x"), SettingsManager.Instance.GetIntValue("favpos27y"))
         End If
     End Sub
 
     Private Sub fav28_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fav28.Click
-        If setintload("favsize28Width") <> 0 Then
-            Me.Width = setintload("favsize28Width")
-            Me.Height = setintload("favsize28height")
-            Me.SetDesktopLocation(setintload("favpos28x"), setintload("favpos28y"))
+        If SettingsManager.Instance.GetIntValue("favsize28Width") <> 0 Then
+            Me.Width = SettingsManager.Instance.GetIntValue("favsize28Width")
+            Me.Height = SettingsManager.Instance.GetIntValue("favsize28height")
+            Me.SetDesktopLocation(SettingsManager.Instance.GetIntValue("favpos28x"), SettingsManager.Instance.GetIntValue("favpos28y"))
         End If
     End Sub
 
     Private Sub fav29_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fav29.Click
-        If setintload("favsize29Width") <> 0 Then
-            Me.Width = setintload("favsize29Width")
-            Me.Height = setintload("favsize29height")
-            Me.SetDesktopLocation(setintload("favpos29x"), setintload("favpos29y"))
+        If SettingsManager.Instance.GetIntValue("favsize29Width") <> 0 Then
+            Me.Width = SettingsManager.Instance.GetIntValue("favsize29Width")
+            Me.Height = SettingsManager.Instance.GetIntValue("favsize29height")
+            Me.SetDesktopLocation(SettingsManager.Instance.GetIntValue("favpos29x"), SettingsManager.Instance.GetIntValue("favpos29y"))
         End If
     End Sub
 
@@ -670,13 +663,13 @@ Partial Public Class Form1
 
         ' This path is relative to the current working directory, not the executable's folder. The
         ' file opens in whatever program is associated with PDF.
-        System.Diagnostics.Process.Start("manual\manual.pdf")
+        ExternalLauncher.Open("manual\manual.pdf")
     End Sub
 
     Private Sub solsaviaのウェブサイトを開くToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles solsaviaのウェブサイトを開くToolStripMenuItem.Click
 
         '現在使われているブラウザでURLにアクセス
-        System.Diagnostics.Process.Start("http://www.vendor.example/")
+        ExternalLauncher.Open("http://www.vendor.example/")
 
     End Sub
 
@@ -707,10 +700,10 @@ Partial Public Class Form1
             ' The / operator divides as Double, and the Integer assignment rounds halves to even.
             ' For example, a cursor at (500,300) with a 200x100 markform places it at (400,250).
             ' An odd width gives a half-pixel value that rounds to the even neighbour.
-            Dim xx As Integer = nx - markform.Width / 2
-            Dim yy As Integer = ny - markform.Height / 2
+            Dim xx As Integer = nx - MarkerFrameForm.Width / 2
+            Dim yy As Integer = ny - MarkerFrameForm.Height / 2
 
-            markform.SetDesktopLocation(xx, yy)
+            MarkerFrameForm.SetDesktopLocation(xx, yy)
 
 
         End If
