@@ -51,8 +51,8 @@ Public NotInheritable Class HotkeyManager
     ''' registrations and reads the settings again.
     ''' </summary>
     Public Sub Register(ByVal windowHandle As IntPtr)
-        _windowHandle = windowHandle
         UnregisterAll()
+        _windowHandle = windowHandle
         ' If hk_enable is anything other than 1, all shortcuts are left unregistered.
         If SettingsManager.Instance.GetIntValue("hk_enable") = 1 Then
             TryRegister(ID_HK_AREA, "hk_area_mod", "hk_area_key")

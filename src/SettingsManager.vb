@@ -8,6 +8,8 @@ Imports Microsoft.Win32
 Public NotInheritable Class SettingsManager
     Private Const KeyPath As String = "Software\valrevo"
     Private Shared _instance As SettingsManager
+    ' Mono's registry fails when two threads open the same key at once.
+    Private Shared ReadOnly _lock As New Object
 
     Public Shared ReadOnly Property Instance() As SettingsManager
         Get
@@ -22,10 +24,12 @@ Public NotInheritable Class SettingsManager
     End Sub
 
     Public Function GetValue(ByVal key As String) As Object
-        Using rk As RegistryKey = Registry.CurrentUser.OpenSubKey(KeyPath)
-            If rk Is Nothing Then Return Nothing
-            Return rk.GetValue(key)
-        End Using
+        SyncLock _lock
+            Using rk As RegistryKey = Registry.CurrentUser.OpenSubKey(KeyPath)
+                If rk Is Nothing Then Return Nothing
+                Return rk.GetValue(key)
+            End Using
+        End SyncLock
     End Function
 
     ''' <summary>
@@ -39,12 +43,14 @@ Public NotInheritable Class SettingsManager
     End Function
 
     Public Sub SetValue(ByVal key As String, ByVal value As Object)
-        Using rk As RegistryKey = Registry.CurrentUser.CreateSubKey(KeyPath)
-            If TypeOf value Is Integer Then
-                rk.SetValue(key, value, RegistryValueKind.DWord)
-            Else
-                rk.SetValue(key, If(value Is Nothing, "", value.ToString()), RegistryValueKind.String)
-            End If
-        End Using
+        SyncLock _lock
+            Using rk As RegistryKey = Registry.CurrentUser.CreateSubKey(KeyPath)
+                If TypeOf value Is Integer Then
+                    rk.SetValue(key, value, RegistryValueKind.DWord)
+                Else
+                    rk.SetValue(key, If(value Is Nothing, "", value.ToString()), RegistryValueKind.String)
+                End If
+            End Using
+        End SyncLock
     End Sub
 End Class
