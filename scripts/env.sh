@@ -13,3 +13,6 @@ if [ -z "$DISPLAY" ]; then
         for i in $(seq 50); do xdpyinfo >/dev/null 2>&1 && break; sleep 0.2; done
     fi
 fi
+# Windows' user32.dll: the stand-in, found by Mono's DllImport("user32.dll") as libuser32.so.
+gcc -shared -fPIC -O2 -o "$ROOT/.run/libuser32.so" "$ROOT/stubs/user32/user32.c" -lX11
+export LD_LIBRARY_PATH="$ROOT/.run${LD_LIBRARY_PATH:+:$LD_LIBRARY_PATH}"

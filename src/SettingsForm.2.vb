@@ -32,7 +32,7 @@ Partial Public Class SettingsForm
     ''' Fills every control from SettingsManager, then sets enabled states. The enable rules read
     ''' the checkboxes, so they must stay after the values are loaded.
     ''' </summary>
-    Private Sub SettingsForm_Load(sender As Object, e As EventArgs)
+    Private Sub SettingsForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         UITheme.Apply(Me)
         Me.Icon = My.Resources.madoico
 

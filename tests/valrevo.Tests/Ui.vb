@@ -29,7 +29,7 @@ Public Module Ui
         _main = Application.OpenForms.OfType(Of MainForm)().First(Function(f) f.IsHandleCreated AndAlso f.Visible)
         ' Load shows other windows, and Mono pumps messages meanwhile: wait until Shown, after Load.
         Dim shown = GetType(Form).GetField("shown_raised", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-        Assert.True(WaitFor(Function() CBool(shown.GetValue(_main)), 20000, False), "MainForm was not shown")
+        Assert.True(WaitFor(Function() CBool(shown.GetValue(_main)) AndAlso _main.InvokeRequired, 20000, False), "MainForm was not shown")
     End Sub
 
     ''' <summary>
