@@ -24,7 +24,7 @@ Public Class webcap
         ' The name is built from second, hour and minute without padding. At 14:05:07 it is
         ' "screen7145.bmp".
         Dim fileFullName As String = folddirectory & "\" & "screen" & TimeOfDay.Second.ToString & TimeOfDay.Hour.ToString & TimeOfDay.Minute.ToString & ".bmp"
-        dummy.Label2.Text = fileFullName
+        AppStateStore.TempFilePath = fileFullName
         hoge.Save(fileFullName, System.Drawing.Imaging.ImageFormat.Bmp)
         ' Image.FromFile keeps the file locked while the picture box holds the image.
         picsave.PictureBox1.Image = Image.FromFile(fileFullName)
@@ -159,10 +159,16 @@ Public Class webcap
     End Sub
 
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
+        If Me.TextBox1.Text = "" Then
+            MessageBox.Show("URL が入力されていません。", "窓フォト", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
+        End If
         webcapbrowser.Show()
+        webcapbrowser.WebBrowser1.Navigate(Me.TextBox1.Text)
     End Sub
 
     Private Sub webcap_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        UITheme.Apply(Me)
         Me.Icon = My.Resources.madoico
     End Sub
 End Class

@@ -1,0 +1,7 @@
+Public Class webcapbrowser
+
+    Private Sub webcapbrowser_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        UITheme.Apply(Me)
+        Me.Icon = My.Resources.madoico
+    End Sub
+End Class
