@@ -345,7 +345,7 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Function createFileName() As String
+    Friend Function createFileName() As String
         '時刻情報を取得します
         Dim dt As System.DateTime = System.DateTime.Now
         '年月日時分秒を取得します
