@@ -194,10 +194,10 @@ Partial Public Class MainForm
         If SettingsManager.Instance.GetValue("renzokufolder") = "" Then
             MessageBox.Show("「保存先フォルダ」が設定されていないため、連続キャプチャを実行できません。", "窓フォト", MessageBoxButtons.OK, MessageBoxIcon.Error)
             'キャンセル
-        ElseIf SettingsManager.Instance.GetValue("renzokukankaku") = "" Then
+        ElseIf CStr(SettingsManager.Instance.GetValue("renzokukankaku")) = "" Then
             MessageBox.Show("「連続キャプチャの撮影間隔」が設定されていないため、連続キャプチャを実行できません。", "窓フォト", MessageBoxButtons.OK, MessageBoxIcon.Error)
             'キャンセル
-        ElseIf SettingsManager.Instance.GetValue("renzokukaisu") = "" Then
+        ElseIf CStr(SettingsManager.Instance.GetValue("renzokukaisu")) = "" Then
             MessageBox.Show("「連続キャプチャの撮影回数」が設定されていないためため、連続キャプチャを実行できません。", "窓フォト", MessageBoxButtons.OK, MessageBoxIcon.Error)
         ElseIf SettingsManager.Instance.GetValue("renban") > 1000000 - SettingsManager.Instance.GetValue("renzokukaisu") Then
             Dim err As String = 1000000 - SettingsManager.Instance.GetValue("renzokukaisu")
@@ -356,10 +356,10 @@ Partial Public Class MainForm
         If SettingsManager.Instance.GetValue("renzokufolder") = "" Then
             MessageBox.Show("「保存先フォルダ」が設定されていないため、連続キャプチャを実行できません。", "窓フォト", MessageBoxButtons.OK, MessageBoxIcon.Error)
             'キャンセル
-        ElseIf SettingsManager.Instance.GetValue("renzokukankaku") = "" Then
+        ElseIf CStr(SettingsManager.Instance.GetValue("renzokukankaku")) = "" Then
             MessageBox.Show("「連続キャプチャの撮影間隔」が設定されていないため、連続キャプチャを実行できません。", "窓フォト", MessageBoxButtons.OK, MessageBoxIcon.Error)
             'キャンセル
-        ElseIf SettingsManager.Instance.GetValue("renzokukaisu") = "" Then
+        ElseIf CStr(SettingsManager.Instance.GetValue("renzokukaisu")) = "" Then
             MessageBox.Show("「連続キャプチャの撮影回数」が設定されていないためため、連続キャプチャを実行できません。", "窓フォト", MessageBoxButtons.OK, MessageBoxIcon.Error)
         ElseIf SettingsManager.Instance.GetValue("renban") > 1000000 - SettingsManager.Instance.GetValue("renzokukaisu") Then
             Dim err As String = 1000000 - SettingsManager.Instance.GetValue("renzokukaisu")

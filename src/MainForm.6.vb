@@ -144,7 +144,7 @@ Partial Public Class MainForm
 
     Private Sub 黒ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 黒ToolStripMenuItem.Click
         MenuStrip1.BackColor = System.Drawing.Color.Gray
-        SettingsManager.Instance.SetValue("menucol", System.Drawing.ColorTranslator.ToHtml(System.Drawing.Color.Black))
+        SettingsManager.Instance.SetValue("menucol", System.Drawing.ColorTranslator.ToHtml(System.Drawing.Color.Gray))
     End Sub
 
     Private Sub 緑ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 緑ToolStripMenuItem.Click

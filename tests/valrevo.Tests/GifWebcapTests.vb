@@ -1,24 +1,10 @@
 Imports System.Drawing.Imaging
-Imports System.Reflection
 
 Public Class GifWebcapTests
     ''' <summary>Opens a window through its menu item.</summary>
     Private Function Open(Of T As Form)(ByVal item As ToolStripMenuItem) As T
         Ui.Post(Sub() item.PerformClick())
         Return Ui.OpenForm(Of T)()
-    End Function
-
-    ''' <summary>Waits for Mono's message box, closes it and returns its text.</summary>
-    Private Function CloseMessage() As String
-        Dim box As Form = Nothing
-        Assert.True(Ui.WaitFor(Function()
-                                   box = Application.OpenForms.OfType(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "MessageBoxForm")
-                                   Return box IsNot Nothing
-                               End Function, 10000))
-        Return Ui.Run(Function()
-                          box.Close()
-                          Return CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
-                      End Function)
     End Function
 
     <Fact>
@@ -37,7 +23,7 @@ Public Class GifWebcapTests
                     f.TextBox1.Text = dir
                     f.MakeGif(gif)
                 End Sub)
-        Assert.Equal("GIFアニメーションを保存しました。", CloseMessage())
+        Assert.Equal("GIFアニメーションを保存しました。", Ui.TakeMessage())
         Assert.True(Ui.WaitFor(Function() f.IsDisposed))
         Using img As Image = Image.FromFile(gif)
             Assert.Equal(3, img.GetFrameCount(FrameDimension.Time))
@@ -49,7 +35,7 @@ Public Class GifWebcapTests
     Public Sub WebcapRefusesEmptyAddress()
         Dim w As webcap = Open(Of webcap)(Ui.Main.ウェブページのキャプチャPToolStripMenuItem)
         Ui.Post(Sub() w.Button4.PerformClick())
-        Assert.Equal("URL が入力されていません。", CloseMessage())
+        Assert.Equal("URL が入力されていません。", Ui.TakeMessage())
         Ui.Run(Sub() w.Close())
     End Sub
 End Class

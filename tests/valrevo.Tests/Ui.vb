@@ -67,6 +67,19 @@ Public Module Ui
         Loop
     End Function
 
+    ''' <summary>Waits for Mono's message box, closes it and returns its text.</summary>
+    Public Function TakeMessage() As String
+        Dim box As Form = Nothing
+        Assert.True(WaitFor(Function()
+                                box = Application.OpenForms.OfType(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "MessageBoxForm")
+                                Return box IsNot Nothing
+                            End Function, 10000), "no message box")
+        Return Run(Function()
+                       box.Close()
+                       Return CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box))
+                   End Function)
+    End Function
+
     ''' <summary>The open form of type TForm once one is visible, or Nothing.</summary>
     Public Function OpenForm(Of TForm As Form)(Optional ByVal timeoutMs As Integer = 5000) As TForm
         Dim found As TForm = Nothing
