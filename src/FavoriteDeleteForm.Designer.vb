@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class favdelwindow
+Partial Class FavoriteDeleteForm
     Inherits System.Windows.Forms.Form
 
     'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
@@ -76,7 +76,7 @@ Partial Class favdelwindow
         Me.Label3.TabIndex = 15
         Me.Label3.Text = "-"
         '
-        'favdelwindow
+        'FavoriteDeleteForm
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -89,7 +89,7 @@ Partial Class favdelwindow
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.MaximizeBox = False
         Me.MinimizeBox = False
-        Me.Name = "favdelwindow"
+        Me.Name = "FavoriteDeleteForm"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "お気に入りサイズ・位置の削除"
         Me.TopMost = True

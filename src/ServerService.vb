@@ -20,7 +20,7 @@ Public Class ServerService
             '指定がない場合、公開にする
             publicflg = "0"
         End If
-        Dim Url As String = "https://cloud.photo-service.example/api/imageUpload.php"
+        Dim Url As String = CloudUrl("api/imageUpload.php")
         Try
             ' This setting is process-wide and stays in force for every later connection.
             ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls11 Or SecurityProtocolType.Tls12
@@ -70,7 +70,7 @@ Public Class ServerService
         'tempに一時的に保存
         Dim tempStr As String = TempSave(picimage)
 
-        Dim Url As String = "https://cloud.photo-service.example/api/tweetImage.php"
+        Dim Url As String = CloudUrl("api/tweetImage.php")
         Try
             ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls11 Or SecurityProtocolType.Tls12
 
@@ -90,7 +90,7 @@ Public Class ServerService
                     MessageBox.Show("Twitterへの投稿に失敗しました。サンプルクラウドのウェブサイトでTwitter連携の設定が行われていない可能性があります。", "窓フォト", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
                     ' Opens the help page in the default browser.
-                    Process.Start("https://cloud.photo-service.example/doc/use.php")
+                    ExternalLauncher.Open(CloudUrl("doc/use.php"))
 
                     Return False
                 End If
@@ -106,6 +106,16 @@ Public Class ServerService
             End Try
         End Try
 
+    End Function
+
+    ''' <summary>
+    ''' The cloud service's address of path: below the CloudServerUrl setting, or below the service's own
+    ''' address while that setting is empty.
+    ''' </summary>
+    Public Shared Function CloudUrl(path As String) As String
+        Dim base As String = SettingsManager.Instance.GetValue("CloudServerUrl")
+        If base = "" Then base = "https://cloud.photo-service.example/"
+        Return base & path
     End Function
 
     Public Function base64Encode(filename As String) As String

@@ -30,7 +30,10 @@ Public Class UpdateCheckForm
                 System.Diagnostics.FileVersionInfo.GetVersionInfo(
                 System.Reflection.Assembly.GetExecutingAssembly.Location)
 
-            Dim url As String = "https://updates.example/madoupdate/madoupd.php"
+            ' The UpdateServerUrl setting points at the update server; empty, its own address is used.
+            Dim url As String = SettingsManager.Instance.GetValue("UpdateServerUrl")
+            If url = "" Then url = "https://updates.example/madoupdate/"
+            url &= "madoupd.php"
 
             Dim enc As System.Text.Encoding =
                 System.Text.Encoding.GetEncoding(

@@ -14,22 +14,23 @@ Public Class pinreg
         Dim lvi As New ListViewItem    '窓フォトからロケーションとサイズを取り出す
         lvi.Text = mypn
         ' Subitems go in the order X, Y, width, height; the pin list reads them by this position.
-        lvi.SubItems.Add(Form1.DesktopLocation.X.ToString)
-        lvi.SubItems.Add(Form1.DesktopLocation.Y.ToString)
-        lvi.SubItems.Add(Form1.Width.ToString())
-        lvi.SubItems.Add(Form1.Height.ToString())
+        lvi.SubItems.Add(MainForm.DesktopLocation.X.ToString)
+        lvi.SubItems.Add(MainForm.DesktopLocation.Y.ToString)
+        lvi.SubItems.Add(MainForm.Width.ToString())
+        lvi.SubItems.Add(MainForm.Height.ToString())
         'ピン画面のリストビューにリストビューアイテムを登録する
-        pin.ListView1.Items.Add(lvi)
+        PinListForm.ListView1.Items.Add(lvi)
         Me.Close()
     End Sub
     'ピンの登録フォームロード時
     Private Sub pinreg_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        UITheme.Apply(Me)
         Me.Icon = My.Resources.madoico
         ' Each load copies the main window's TopMost setting onto this dialog.
-        If Form1.TopMost = True And Me.TopMost = False Then
+        If MainForm.TopMost = True And Me.TopMost = False Then
             Me.TopMost = True
         End If
-        If Form1.TopMost = False And Me.TopMost = True Then
+        If MainForm.TopMost = False And Me.TopMost = True Then
             Me.TopMost = False
         End If
         TextBox1.Clear()
