@@ -17,7 +17,7 @@ Public Class SettingsFormTests
         Dim was As Boolean = Ui.Run(Function() f.CheckBox4.Checked)
         Ui.Run(Sub()
                    f.CheckBox4.Checked = Not was
-                   f.CheckBox8.CheckState = CheckState.Indeterminate
+                   f.CheckBox8.CheckState = CheckState.Checked
                    f.RadioButton2.Checked = True
                    f.ComboBox1.SelectedItem = "BMP形式"
                    f.TextBox13.Text = "42"
@@ -29,8 +29,12 @@ Public Class SettingsFormTests
                End Sub)
         Assert.True(Closed(f))
         Dim s = SettingsManager.Instance
-        Assert.Equal(New Object() {If(was, 0, 1), 2, 2, 42, "BMP形式", 6, 120},
+        Assert.Equal(New Object() {If(was, 0, 1), 1, 2, 42, "BMP形式", 6, 120},
                      {"wtop", "autosave", "setmode", "jpgquality", "defaulttype", "hk_desk_mod", "hk_desk_key"}.Select(Function(k) s.GetValue(k)))
+        ' The main window shows what was saved.
+        Assert.Equal(Not was, Ui.Run(Function() Ui.Main.TopMost))
+        ' The third state, the one-shot autosave 2, loads as Indeterminate.
+        s.SetValue("autosave", 2)
         Dim g = Open()
         Assert.Equal(String.Join(",", Not was, "Indeterminate,True,BMP形式,42,42,True,True,False,True,F9"),
                      Ui.Run(Function() String.Join(",", g.CheckBox4.Checked, g.CheckBox8.CheckState, g.RadioButton2.Checked, g.ComboBox1.Text,
