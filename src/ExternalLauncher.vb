@@ -3,6 +3,11 @@
 ''' </summary>
 Public NotInheritable Class ExternalLauncher
     Public Shared Sub Open(ByVal target As String)
-        Process.Start(New ProcessStartInfo(target) With {.UseShellExecute = True})
+        ' Windows opens it by itself; elsewhere the desktop's handler is xdg-open.
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            Process.Start("xdg-open", """" & target & """")
+        Else
+            Process.Start(target)
+        End If
     End Sub
 End Class
