@@ -81,6 +81,13 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
+    Public Sub HelpItemsHandTheirAddressesToTheDesktop()
+        Dim log As String = Environment.GetEnvironmentVariable("XDG_OPEN_LOG")
+        Ui.Run(Sub() Ui.Main.ご寄付についてDToolStripMenuItem.PerformClick())
+        Assert.True(Ui.WaitFor(Function() File.Exists(log) AndAlso File.ReadAllText(log).Contains("/info/donation.html"), 5000, False))
+    End Sub
+
+    <Fact>
     Public Sub ExitWithEnpoRestoresPlaceAndSizeAtNextStart()
         Dim m As MainForm = Ui.Main
         SettingsManager.Instance.SetValue("enpo", 1)
