@@ -61,9 +61,13 @@ Public Class CaptureTests
     End Sub
 
     <Fact>
-    Public Sub ContinuousCaptureWritesNumberedFilesThenStops()
+    Public Sub ContinuousCaptureWritesNumberedFilesThenStopsAndOpensTheGifWindow()
         Dim m As MainForm = Ui.Main
+        SettingsManager.Instance.SetValue("gifw", 1)
         Ui.Run(Sub() m.連続キャプチャEToolStripMenuItem.PerformClick())
+        Dim gif As AnimatedGifForm = Ui.OpenForm(Of AnimatedGifForm)(15000)
+        Assert.Equal(_dir, Ui.Run(Function() gif.TextBox1.Text))
+        Ui.Run(Sub() gif.Close())
         Assert.True(Ui.WaitFor(Function() m.キャプチャCToolStripMenuItem.Enabled AndAlso Not m.Timer3.Enabled AndAlso Not m.Timer7.Enabled, 15000))
         Assert.Equal({"ren000000.png", "ren000001.png", "ren000002.png"}, Directory.GetFiles(_dir).Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f).ToArray())
         Assert.Equal(3, SettingsManager.Instance.GetIntValue("renban"))
