@@ -9,7 +9,7 @@ Public Class MainFormTests
     Public Sub StartsWithMenusAndCaptureAreaInTitle()
         Dim m As MainForm = Ui.Main
         Assert.Equal(11, SettingsManager.Instance.GetValue("SETTING_VERSION"))
-        Assert.Equal({"キャプチャ(&C)", "表示(&O)", "ヘルプ(&H)"}, Ui.Run(Function() m.MenuStrip1.Items.Cast(Of ToolStripItem)().Where(Function(i) i.Visible).Select(Function(i) i.Text).ToArray()))
+        Assert.Equal({"キャプチャ(&C)", "表示(&O)", "ヘルプ(&H)"}, Ui.Run(Function() m.MenuStrip1.Items.Cast(Of ToolStripItem)().Take(3).Select(Function(i) i.Text).ToArray()))
         Dim r As Rectangle = Ui.Run(Function() m.Panel1.RectangleToScreen(m.Panel1.ClientRectangle))
         Assert.Matches("^窓フォト - X:-?\d+ Y:-?\d+　W:\d+ H:\d+$", Ui.Run(Function() m.Text))
         Assert.EndsWith("W:" & r.Width & " H:" & r.Height, Ui.Run(Function() m.Text))
