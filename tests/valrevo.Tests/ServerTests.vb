@@ -13,7 +13,7 @@ Public Class CloudServerFixture
         Url = $"http://127.0.0.1:{port}/"
         Apply("CloudServerUrl", Url, "UpdateServerUrl", Url)
         File.WriteAllText(Path.Combine(Store, "accounts.txt"), "k1,t1" & vbLf)
-        Dim exe As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "CloudServer.exe") ' copied here by the ProjectReference
+        Dim exe As String = Path.Combine(Path.GetDirectoryName(GetType(CloudServerFixture).Assembly.Location), "CloudServer.exe") ' copied here by the ProjectReference
         _server = Process.Start(New ProcessStartInfo("mono", $"""{exe}"" {port} ""{Store}""") With {.UseShellExecute = False, .RedirectStandardOutput = True})
         _server.StandardOutput.ReadLine()
         _server.StandardOutput.ReadToEndAsync()
