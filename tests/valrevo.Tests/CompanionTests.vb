@@ -23,16 +23,6 @@ Public Class CompanionTests
         Ui.Post(Sub() C(Of Button)(f, button).PerformClick())
     End Sub
 
-    ''' <summary>Closes the information box a dialog shows (caption 窓フォト).</summary>
-    Private Shared Sub Confirm()
-        Dim box As Form = Nothing
-        Assert.True(Ui.WaitFor(Function()
-                                   box = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Text = "窓フォト" AndAlso f.Visible)
-                                   Return box IsNot Nothing
-                               End Function))
-        Ui.Run(Sub() box.Close())
-    End Sub
-
     <Fact>
     Public Sub FavouriteRegisteredAppliedAndDeleted()
         Ui.Run(Sub() Ui.Main.Bounds = New Rectangle(100, 120, 400, 300))
@@ -41,7 +31,7 @@ Public Class CompanionTests
         Dim reg = Ui.OpenForm(Of favwindow)()
         Ui.Run(Sub() C(Of TextBox)(reg, "TextBox1").Text = "横長")
         Click(reg, "Button1")
-        Confirm()
+        Ui.TakeMessage()
         Assert.Equal("横長", Ui.Run(Function() Item("fav0").Text))
         Ui.Run(Sub()
                    Ui.Main.Bounds = New Rectangle(10, 10, 300, 200)
@@ -52,7 +42,7 @@ Public Class CompanionTests
         Dim del = Ui.OpenForm(Of FavoriteDeleteForm)()
         Ui.Run(Sub() C(Of ComboBox)(del, "ComboBox1").SelectedIndex = 0)
         Click(del, "Button1")
-        Confirm()
+        Ui.TakeMessage()
         Assert.True(Ui.WaitFor(Function() Item("fav0").Text = "未登録"))
         Ui.Run(Sub() del.Close())
     End Sub

@@ -1,8 +1,4 @@
 Public Class SaveTests
-    Private Shared Function Find(Of T As Control)(ByVal f As Form, ByVal name As String) As T
-        Return CType(f.Controls.Find(name, True)(0), T)
-    End Function
-
     <Fact>
     Public Sub SaveDialogWritesEachOfTheFiveFormats()
         Dim dir As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString())).FullName
@@ -10,7 +6,7 @@ Public Class SaveTests
         Dim heads = {"89-50-4E-47", "FF-D8-FF", "42-4D", "47-49-46", "49-49-2A"}
         Ui.Run(Sub()
                    Using f As New picsave()
-                       Find(Of PictureBox)(f, "PictureBox1").Image = New Bitmap(40, 30)
+                       f.PictureBox1.Image = New Bitmap(40, 30)
                        For i = 1 To 5
                            f.SaveAs(Path.Combine(dir, "a." & exts(i - 1)), i)
                        Next
@@ -40,11 +36,11 @@ Public Class SaveTests
         Ui.Run(Sub()
                    Dim f As New renzokuset()
                    f.Show()
-                   Find(Of TextBox)(f, "TextBox1").Text = "/tmp/ren/"
-                   Find(Of TextBox)(f, "TextBox2").Text = "500"
-                   Find(Of TextBox)(f, "TextBox3").Text = "3"
-                   Find(Of TextBox)(f, "TextBox4").Text = "shot"
-                   Find(Of Button)(f, "Button1").PerformClick()
+                   f.TextBox1.Text = "/tmp/ren/"
+                   f.TextBox2.Text = "500"
+                   f.TextBox3.Text = "3"
+                   f.TextBox4.Text = "shot"
+                   f.Button1.PerformClick()
                End Sub)
         Dim s As SettingsManager = SettingsManager.Instance
         Assert.Equal({"/tmp/ren/", "500", "3", "shot"}, {"renzokufolder", "renzokukankaku", "renzokukaisu", "settouji"}.Select(Function(k) s.GetValue(k).ToString()))

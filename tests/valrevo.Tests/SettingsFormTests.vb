@@ -1,8 +1,6 @@
 Public Class SettingsFormTests
     ''' <summary>Opens the dialog as 設定 does (modal) and returns it once it shows.</summary>
     Private Shared Function Open() As SettingsForm
-        ' Just after the start Mono's Invoke still runs on the calling thread; wait until it does not.
-        Assert.True(Ui.WaitFor(Function() Ui.Main.InvokeRequired, 20000, False))
         Ui.Post(Sub() Call New SettingsForm().ShowDialog())
         Return Ui.OpenForm(Of SettingsForm)()
     End Function
@@ -50,12 +48,7 @@ Public Class SettingsFormTests
                     f.TextBox4.Text = "abc"
                     f.Button2.PerformClick()
                 End Sub)
-        Dim box As Form = Nothing
-        Assert.True(Ui.WaitFor(Function()
-                                   box = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Text = "窓フォト" AndAlso x.Visible)
-                                   Return box IsNot Nothing
-                               End Function))
-        Ui.Run(Sub() box.Close())
+        Ui.TakeMessage()
         Assert.Equal("TabPage3", Ui.Run(Function() f.TabControl1.SelectedTab.Name))
         Ui.Run(Sub() f.Button1.PerformClick())
         Assert.True(Closed(f))
