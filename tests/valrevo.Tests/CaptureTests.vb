@@ -47,6 +47,23 @@ Public Class CaptureTests
         Assert.True(Ui.Run(Function() m.Visible AndAlso m.WindowState = FormWindowState.Normal AndAlso m.Opacity > 0))
     End Sub
 
+    ''' <summary>The combination pressed on the display, whichever window has the focus.</summary>
+    <Fact>
+    Public Sub PressedHotkeyCapturesTheArea()
+        SettingsManager.Instance.SetValue("hk_enable", 1)
+        SettingsManager.Instance.SetValue("hk_area_mod", HotkeyManager.MOD_CONTROL Or HotkeyManager.MOD_ALT)
+        SettingsManager.Instance.SetValue("hk_area_key", CInt(Keys.A))
+        SettingsManager.Instance.SetValue("fnametemp", "hotkey")
+        Dim m As MainForm = Ui.Main
+        Ui.Run(Sub() m.終了XToolStripMenuItem.PerformClick())
+        Assert.True(Ui.WaitFor(Function() m.IsDisposed, 10000, False))
+        m = Ui.Main
+        Process.Start("xdotool", "key ctrl+alt+a").WaitForExit()
+        Assert.True(Ui.WaitFor(Function() File.Exists(_dir & "hotkey.png") AndAlso Not m.Timer2.Enabled, 10000), "no capture")
+        SettingsManager.Instance.SetValue("hk_enable", 0)
+        Ui.Run(Sub() HotkeyManager.Instance.Register(m.Handle))
+    End Sub
+
     ''' <summary>Mono's X11 clipboard carries no images, so only the no-bitmap branch can run here.</summary>
     <Fact>
     Public Sub ClipboardCaptureStartsNothingWithoutABitmap()
