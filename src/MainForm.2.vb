@@ -445,6 +445,11 @@ Partial Public Class MainForm
             TutorialForm.Show()
         End If
 
+        ' Windows NT 5.x (2000 / XP / Server 2003) gets its notice until its 閉じる button stores xpmode 1.
+        If Environment.OSVersion.Platform = PlatformID.Win32NT AndAlso Environment.OSVersion.Version.Major = 5 AndAlso SettingsManager.Instance.GetIntValue("xpmode") <> 1 Then
+            CompatibilityModeForm.ShowDialog()
+        End If
+
         ' The size and position saved on close under enpo = 1 are restored only while enpo is
         ' still 1.
         If (SettingsManager.Instance.GetValue("enpo") = 1) Then

@@ -119,4 +119,16 @@ Public Class CompanionTests
         Assert.Equal(1, SettingsManager.Instance.GetIntValue("tushow"))
         Ui.Run(Sub() f.Close())
     End Sub
+
+    <Fact>
+    Public Sub CompatibilityNoticeShowsItsTextAndStoresXpmode()
+        SettingsManager.Instance.SetValue("xpmode", 0)
+        Dim f As CompatibilityModeForm = Ui.Run(Function() New CompatibilityModeForm())
+        Ui.Post(Sub() f.ShowDialog())
+        Assert.Same(f, Ui.OpenForm(Of CompatibilityModeForm)())
+        Assert.Contains("Windows NT 5.x", Ui.Run(Function() f.Label2.Text))
+        Ui.Run(Sub() f.Button1.PerformClick())
+        Assert.Equal(1, SettingsManager.Instance.GetIntValue("xpmode"))
+        Assert.False(Ui.Run(Function() f.Visible))
+    End Sub
 End Class
