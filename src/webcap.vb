@@ -159,12 +159,7 @@ Public Class webcap
     End Sub
 
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
-        If Me.TextBox1.Text = "" Then
-            MessageBox.Show("URL が入力されていません。", "窓フォト", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-            Exit Sub
-        End If
         webcapbrowser.Show()
-        webcapbrowser.WebBrowser1.Navigate(Me.TextBox1.Text)
     End Sub
 
     Private Sub webcap_Load(sender As Object, e As EventArgs) Handles MyBase.Load
