@@ -132,7 +132,8 @@ static void *watch(void *unused) {
     p.fd = ConnectionNumber(dpy);
     p.events = POLLIN;
     for (;;) {
-        poll(&p, 1, 100);
+        /* Events another call's round trip already read wait in Xlib's queue, not on the socket. */
+        if (poll(&p, 1, 100) <= 0 && !XQLength(dpy)) continue;
         begin();
         while (XPending(dpy)) {
             XNextEvent(dpy, &ev);
