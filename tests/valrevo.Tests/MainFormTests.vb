@@ -85,10 +85,11 @@ Public Class MainFormTests
         Dim log As String = Environment.GetEnvironmentVariable("XDG_OPEN_LOG")
         Ui.Run(Sub() Ui.Main.ご寄付についてDToolStripMenuItem.PerformClick())
         Assert.True(Ui.WaitFor(Function() File.Exists(log) AndAlso File.ReadAllText(log).Contains("/info/donation.html"), 5000, False))
+        Dim before As Integer = File.ReadAllLines(log).Length
         Ui.Run(Sub() Ui.Main.ヘルプを見るCToolStripMenuItem.PerformClick())
         Dim manual As String = Nothing
         Assert.True(Ui.WaitFor(Function()
-                                   manual = File.ReadAllLines(log).LastOrDefault(Function(l) l.EndsWith("manual.pdf"))
+                                   manual = File.ReadAllLines(log).Skip(before).FirstOrDefault(Function(l) l.EndsWith("manual.pdf"))
                                    Return manual IsNot Nothing
                                End Function, 5000, False))
         Assert.StartsWith("%PDF", File.ReadAllText(manual))
