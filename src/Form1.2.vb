@@ -515,10 +515,11 @@ Partial Public Class Form1
     ''' <summary>
     ''' Size and position are saved only when enpo is 1. Form1_Load restores them from the same
     ''' keys.
+    ''' A minimized window keeps what was saved before.
     ''' </summary>
     Private Sub Form1_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         On Error Resume Next
-        If setload("enpo") = 1 Then
+        If setload("enpo") = 1 And WindowState <> FormWindowState.Minimized Then
             setwrite("endwidthsize", Me.Size.Width)
             setwrite("endheightsize", Me.Size.Height)
             setwrite("endxpos", Me.DesktopLocation.X)
@@ -532,9 +533,9 @@ Partial Public Class Form1
     Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         On Error Resume Next
 
-        ' With closeTask 1, closing sends the window to the tray instead. Any real exit has to set
-        ' endFlg to True before closing.
-        If (setload("closeTask") = "1" And endFlg = False) Then
+        ' With closeTask 1, the user's closing sends the window to the tray instead. Any real exit by
+        ' the user has to set endFlg to True before closing; a shutdown or Application.Exit closes.
+        If (setload("closeTask") = "1" And endFlg = False And e.CloseReason = CloseReason.UserClosing) Then
             e.Cancel = True
             タスクトレイに格納YToolStripMenuItem.PerformClick()
         End If
@@ -651,11 +652,11 @@ Partial Public Class Form1
                     hwnd <> moveWindowHandle And _
                         hwnd <> IntPtr.Zero Then
 
-            targetWindowHandle = GetForegroundWindow()
+            targetWindowHandle = hwnd
         End If
 
-        ' Until Form1 has been seen as the active form once, each tick activates it again. While
-        ' this is pending with runTask 1, the tray click is also repeated on every tick.
+        ' Until Form1 has been seen as the active form once, each tick activates it again. With
+        ' runTask 1 the tray click comes once and ends this.
         If runendflg <> True Then
             ' ActiveForm is Nothing when no form of this application is active; the resulting
             ' error is skipped.
@@ -664,14 +665,14 @@ Partial Public Class Form1
                 Me.Activate()
             End If
 
-            If Form.ActiveForm.ToString.Contains("valrevo.Form1") Then
+            If Form.ActiveForm IsNot Nothing AndAlso Form.ActiveForm.ToString.Contains("valrevo.Form1") Then
 
                 runendflg = True
             End If
 
             If setload("runTask") = "1" Then
                 タスクトレイに格納YToolStripMenuItem.PerformClick()
-
+                runendflg = True
             End If
 
         End If

@@ -19,7 +19,7 @@ Partial Public Class Form1
                 Dim hWnd As IntPtr
                 hWnd = p.MainWindowHandle
                 ' The handle value shows as field 1 of the debug overlay.
-                dummy.Label1.Text = Handle
+                dummy.Label1.Text = Handle.ToString
                 c = WindowState
             End If
         End If

@@ -39,7 +39,7 @@ Partial Public Class Form1
     ''' Blocks the calling thread. On the UI thread, no messages or timer ticks are handled until it
     ''' returns.
     ''' </summary>
-    Public Declare Sub Sleep Lib "KERNEL32" (ByVal dwMilliseconds As Long)
+    Public Declare Sub Sleep Lib "KERNEL32" (ByVal dwMilliseconds As Integer)
     ''' <summary>
     ''' Returns the thread id, which AttachThreadInput needs. The process id only comes back through
     ''' lpdwProcessId.

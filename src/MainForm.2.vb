@@ -268,7 +268,8 @@ Partial Public Class MainForm
         Try
             ' A failure while saving the position is swallowed, so closing still unregisters
             ' hotkeys and exits.
-            If (SettingsManager.Instance.GetValue("enpo") = 1) Then
+            ' A minimized window keeps the place and size saved before.
+            If (SettingsManager.Instance.GetValue("enpo") = 1) And Me.WindowState <> FormWindowState.Minimized Then
                 SettingsManager.Instance.SetValue("endwidthsize", Me.Size.Width)
                 SettingsManager.Instance.SetValue("endheightsize", Me.Size.Height)
                 SettingsManager.Instance.SetValue("endxpos", Me.DesktopLocation.X)
@@ -281,9 +282,9 @@ Partial Public Class MainForm
         Application.Exit()
     End Sub
     Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' With closeTask "1" the close is cancelled and the form goes to the tray instead. The
-        ' form only closes here while _endFlg is True.
-        If SettingsManager.Instance.GetValue("closeTask") = "1" And _endFlg = False Then
+        ' With closeTask "1" the user's close is cancelled and the form goes to the tray instead,
+        ' unless _endFlg is True. A shutdown or Application.Exit still closes the form.
+        If SettingsManager.Instance.GetValue("closeTask") = "1" And _endFlg = False And e.CloseReason = CloseReason.UserClosing Then
             e.Cancel = True
             タスクトレイに格納YToolStripMenuItem.PerformClick()
         End If
@@ -386,12 +387,11 @@ Partial Public Class MainForm
         Dim CurrentActiveWindow As IntPtr = NativeMethods.GetForegroundWindow()
 
         If CurrentActiveWindow <> myWindowHandle And CurrentActiveWindow <> contrWindowHandle And CurrentActiveWindow <> pinWindowHandle And CurrentActiveWindow <> moveWindowHandle And CurrentActiveWindow <> IntPtr.Zero Then
-            targetWindowHandle = NativeMethods.GetForegroundWindow()
+            targetWindowHandle = CurrentActiveWindow
         End If
 
         ' This block runs only until the main form has been seen active once. Until then it keeps
-        ' activating the form, and with runTask "1" it sends the form to the tray on each such
-        ' tick.
+        ' activating the form; with runTask "1" it sends the form to the tray once and ends there.
         If (runendflg = False) Then
             Try
                 If Form.ActiveForm IsNot Nothing Then
@@ -407,6 +407,7 @@ Partial Public Class MainForm
 
                 If SettingsManager.Instance.GetValue("runTask") = "1" Then
                     タスクトレイに格納YToolStripMenuItem.PerformClick()
+                    runendflg = True
                 End If
 
             Catch ex As Exception

@@ -80,6 +80,25 @@ Public Class MainFormTests
         Assert.True(Ui.Run(Function() m.Visible AndAlso Application.OpenForms.OfType(Of ControlPanelForm)().Any(Function(f) f.Visible)))
     End Sub
 
+    ''' <summary>
+    ''' Without a window manager the main window is never seen active, so runTask's tray comes on the timer.
+    ''' </summary>
+    <Fact>
+    Public Sub StartToTrayComesOnceAndCloseToTrayLetsApplicationExitThrough()
+        Dim m As MainForm = Ui.Main
+        SettingsManager.Instance.SetValue("runTask", "1")
+        Dim hidden As Boolean = Ui.WaitFor(Function() Not m.Visible)
+        Ui.Run(Sub() m.開くToolStripMenuItem.PerformClick())
+        Threading.Thread.Sleep(1000)
+        Dim restored As Boolean = Ui.Run(Function() m.Visible)
+        SettingsManager.Instance.SetValue("runTask", "0")
+        Assert.True(hidden AndAlso restored, "hidden " & hidden & ", restored " & restored)
+        SettingsManager.Instance.SetValue("closeTask", "1")
+        Ui.Run(Sub() Application.Exit())
+        SettingsManager.Instance.SetValue("closeTask", "0")
+        Assert.True(Ui.WaitFor(Function() m.IsDisposed, 10000, False))
+    End Sub
+
     <Fact>
     Public Sub HelpItemsHandTheirAddressesToTheDesktop()
         Dim log As String = Environment.GetEnvironmentVariable("XDG_OPEN_LOG")
