@@ -75,7 +75,8 @@ Partial Public Class SettingsForm
     ''' Asks for the capture folder and writes it into TextBox2 with a trailing backslash.
     ''' </summary>
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
-        FolderBrowserDialog1.ShowDialog()
+        ' Cancel keeps the box's current text.
+        If FolderBrowserDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         ' An empty SelectedPath means no folder has been picked, so the box keeps its current
         ' text.
         If FolderBrowserDialog1.SelectedPath <> "" Then

@@ -56,6 +56,27 @@ Public Class SettingsFormTests
     End Sub
 
     <Fact>
+    Public Sub CancelledFolderBrowserKeepsTheTypedFolder()
+        Dim f = Open()
+        Ui.Run(Sub()
+                   f.TabControl1.SelectedTab = f.TabPage2
+                   ' A folder picked earlier, then a folder typed by hand.
+                   f.FolderBrowserDialog1.SelectedPath = Path.GetTempPath()
+                   f.TextBox2.Text = "/typed/"
+               End Sub)
+        Ui.Post(Sub() f.Button3.PerformClick())
+        Dim d As Form = Nothing
+        Assert.True(Ui.WaitFor(Function()
+                                   d = Application.OpenForms.OfType(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "DialogForm" AndAlso x.Visible)
+                                   Return d IsNot Nothing
+                               End Function))
+        Ui.Run(Sub() d.Close())
+        Assert.True(Closed(d))
+        Assert.Equal("/typed/", Ui.Run(Function() f.TextBox2.Text))
+        Ui.Run(Sub() f.Close())
+    End Sub
+
+    <Fact>
     Public Sub EnableRulesFollowTheirCheckBoxes()
         Dim f = Open()
         Dim seen = Function() Ui.Run(Function() String.Join(",", f.Panel3.Enabled, f.CheckBox35.Enabled, f.Panel5.Enabled, f.Panel6.Enabled))
