@@ -110,7 +110,10 @@ Partial Public Class MainForm
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
             ' A Bitmap made from a file keeps that file open for as long as the image lives.
+            ' The one it replaces is disposed.
+            Dim old As Image = PictureBox1.Image
             PictureBox1.Image = New Bitmap(OpenFileDialog1.FileName)
+            If old IsNot Nothing Then old.Dispose()
 
         End If
 
@@ -128,6 +131,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub 画像を消すLToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 画像を消すLToolStripMenuItem.Click
+        If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
         PictureBox1.Image = Nothing
         PictureBox1.Visible = False
     End Sub

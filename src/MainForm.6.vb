@@ -264,6 +264,7 @@ Partial Public Class MainForm
         If SettingsManager.Instance.GetValue("renzokutype") = "TIFF形式" Then
             imgbmp.Save(SettingsManager.Instance.GetValue("renzokufolder") + SettingsManager.Instance.GetValue("settouji") + String.Format("{0:D6}", filename).ToString + ".tiff", Imaging.ImageFormat.Tiff)
         End If
+        imgbmp.Dispose()
         filename += 1
         nokori += 1
         Dim s As Integer
@@ -327,6 +328,7 @@ Partial Public Class MainForm
         If SettingsManager.Instance.GetValue("renzokutype") = "TIFF形式" Then
             imgbmp.Save(SettingsManager.Instance.GetValue("renzokufolder") + SettingsManager.Instance.GetValue("settouji") + String.Format("{0:D6}", filename).ToString + ".tiff", Imaging.ImageFormat.Tiff)
         End If
+        imgbmp.Dispose()
         filename += 1
         nokori += 1
         Dim s As Integer

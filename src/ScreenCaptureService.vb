@@ -27,6 +27,7 @@ Public Class ScreenCaptureService
         End Using
         ' The cursor is drawn onto the copy r, which is what gets returned.
         Dim r As New Bitmap(myimg)
+        myimg.Dispose()
         Dim g2 As Graphics = Graphics.FromImage(r)
         If _cursorOn() Then
             Dim cp As Point
@@ -40,6 +41,7 @@ Public Class ScreenCaptureService
             Cursors.Default.Draw(g2, x)
 
         End If
+        g2.Dispose()
         Return r
     End Function
 
@@ -53,8 +55,10 @@ Public Class ScreenCaptureService
                                 System.Windows.Forms.Screen.PrimaryScreen.Bounds.Size, CopyPixelOperation.SourceCopy)
         End Using
         Dim r As New Bitmap(myimg)
+        myimg.Dispose()
         Dim g2 As Graphics = Graphics.FromImage(r)
         DrawDesktopCursor(g2)
+        g2.Dispose()
         Return r
     End Function
 
@@ -85,6 +89,9 @@ Public Class ScreenCaptureService
 
         End If
         g.Dispose()
+        g2.Dispose()
+        r.Dispose()
+        cboardImg.Dispose()
         Return r2
     End Function
 
@@ -100,6 +107,9 @@ Public Class ScreenCaptureService
         Dim g2 As Graphics = Graphics.FromImage(r2)
         DrawDesktopCursor(g2)
         g.Dispose()
+        g2.Dispose()
+        r.Dispose()
+        cboardImg.Dispose()
         Return r2
     End Function
 

@@ -26,10 +26,14 @@ Public Class webcap
         Dim fileFullName As String = folddirectory & "\" & "screen" & TimeOfDay.Second.ToString & TimeOfDay.Hour.ToString & TimeOfDay.Minute.ToString & ".bmp"
         AppStateStore.TempFilePath = fileFullName
         hoge.Save(fileFullName, System.Drawing.Imaging.ImageFormat.Bmp)
+        hoge.Dispose()
         ' Image.FromFile keeps the file locked while the picture box holds the image.
         picsave.PictureBox1.Image = Image.FromFile(fileFullName)
         Me.Label2.Text = ""
         picsave.ShowDialog()
+        ' Disposing the image lets go of the file; the next use of picsave gets a fresh form.
+        picsave.PictureBox1.Image.Dispose()
+        picsave.Dispose()
     End Sub
     Public Function GetBitmapFromWeb(ByVal Url As String, ByVal HtmlSize As Size, _
                                    ByVal BitmapSize As Size) As Image
@@ -92,10 +96,11 @@ Public Class webcap
                 g = Graphics.FromImage(bmp)
                 hdc = g.GetHdc()
 
-                OleDraw(ptr, DVASPECT.DVASPECT_CONTENT, hdc, New Rectangle(0, 0, bmp.Width, bmp.Height))
+                Marshal.ThrowExceptionForHR(OleDraw(ptr, DVASPECT.DVASPECT_CONTENT, hdc, New Rectangle(0, 0, bmp.Width, bmp.Height)))
 
             Catch ex As Exception
-
+                ' The outer Catch turns the failure into Nothing once the Finally has run.
+                Throw
             Finally
                 ' The HDC must be released before the Graphics is disposed, because the Graphics
                 ' cannot be used while it holds the HDC.
@@ -107,9 +112,6 @@ Public Class webcap
                 End If
                 If Not ptr.Equals(IntPtr.Zero) Then
                     Marshal.Release(ptr)
-                End If
-                If ax IsNot Nothing AndAlso Marshal.IsComObject(ax) Then
-                    Marshal.ReleaseComObject(ax)
                 End If
             End Try
 
@@ -128,6 +130,7 @@ Public Class webcap
             g2.PixelOffsetMode = Drawing2D.PixelOffsetMode.HighQuality
             g2.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
             g2.DrawImage(bmp, 0, 0, bmp2.Width, bmp2.Height)
+            bmp.Dispose()
             Return bmp2
         Catch ex As Exception
             Return Nothing
