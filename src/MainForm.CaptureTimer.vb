@@ -85,7 +85,6 @@ Partial Public Class MainForm
                 ' are both on.
                 If SettingsManager.Instance.GetValue("autoserver") = 1 And (SettingsManager.Instance.GetValue("autosave") = 1 Or (SettingsManager.Instance.GetValue("clpcopy") = 1 And SettingsManager.Instance.GetValue("showsdialog") = 1)) Then
                     Dim serv As ServerService = New ServerService
-                    Dim date1 As Date = Date.Now
                     Dim address As String = SettingsManager.Instance.GetValue("AutoServerPublic")
                     serv.imageUpload(capture, fileName, address)
                     If Not SettingsManager.Instance.GetValue("TweetWindow") = "0" Then
@@ -221,7 +220,6 @@ Partial Public Class MainForm
 
                 If SettingsManager.Instance.GetValue("autoserver") = 1 And (SettingsManager.Instance.GetValue("autosave") = 1 Or (SettingsManager.Instance.GetValue("clpcopy") = 1 And SettingsManager.Instance.GetValue("showsdialog") = 1)) Then
                     Dim serv As ServerService = New ServerService
-                    Dim date1 As Date = Date.Now
                     Dim address As String = SettingsManager.Instance.GetValue("AutoServerPublic")
                     serv.imageUpload(capture, fileName, address)
                     If Not SettingsManager.Instance.GetValue("TweetWindow") = "0" Then
@@ -316,7 +314,6 @@ Partial Public Class MainForm
                 End If
                 If SettingsManager.Instance.GetValue("autoserver") = 1 And (SettingsManager.Instance.GetValue("autosave") = 1 Or (SettingsManager.Instance.GetValue("clpcopy") = 1 And SettingsManager.Instance.GetValue("showsdialog") = 1)) Then
                     Dim serv As ServerService = New ServerService
-                    Dim date1 As Date = Date.Now
                     Dim address As String = SettingsManager.Instance.GetValue("AutoServerPublic")
                     serv.imageUpload(capture, fileName, address)
                     If Not SettingsManager.Instance.GetValue("TweetWindow") = "0" Then

@@ -33,7 +33,6 @@ Partial Public Class MainForm
                 ' ignored.
                 If rect.left > 0 And rect.top > 0 Then
                     '窓フォトの作業エリアとウィンドウ上部の余白(キャプションバーの高さ)・左右の余白分を考慮
-                    Dim mi As String = CInt(SystemInformation.CaptionHeight)
                     ' Panel1's screen position sits below and right of the form's outer edge, so
                     ' mub and mlr come out negative. For example, with the form top at 100 and
                     ' Panel1 at screen Y 131, mub is -31.
@@ -206,7 +205,7 @@ Partial Public Class MainForm
         ElseIf SettingsManager.Instance.GetValue("renban") > 1000000 - SettingsManager.Instance.GetValue("renzokukaisu") Then
             Dim err As String = 1000000 - SettingsManager.Instance.GetValue("renzokukaisu")
             MessageBox.Show("「連番の開始番号」は、「連続キャプチャの撮影回数」を許容する数値にしてください。" + vbCrLf + _
-                            "今回の場合 " + CStr(err) + " 以下で設定してください。", "窓フォト", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            "今回の場合 " + err + " 以下で設定してください。", "窓フォト", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 'キャンセル
         Else
 
@@ -368,7 +367,7 @@ Partial Public Class MainForm
         ElseIf SettingsManager.Instance.GetValue("renban") > 1000000 - SettingsManager.Instance.GetValue("renzokukaisu") Then
             Dim err As String = 1000000 - SettingsManager.Instance.GetValue("renzokukaisu")
             MessageBox.Show("「連番の開始番号」は、「連続キャプチャの撮影回数」を許容する数値にしてください。" + vbCrLf + _
-                            "今回の場合 " + CStr(err) + " 以下で設定してください。", "窓フォト", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            "今回の場合 " + err + " 以下で設定してください。", "窓フォト", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 'キャンセル
         Else
             griddraw(0, 1)                      'グリッド描画処理(グリッド線を表示)
@@ -698,8 +697,8 @@ Partial Public Class MainForm
 
         If 枠の追尾ToolStripMenuItem.Checked = True Then
 
-            Dim nx As Integer = CInt(Cursor.Position.X.ToString)
-            Dim ny As Integer = CInt(Cursor.Position.Y.ToString)
+            Dim nx As Integer = Cursor.Position.X
+            Dim ny As Integer = Cursor.Position.Y
 
             ' The / operator divides as Double, and the Integer assignment rounds halves to even.
             ' For example, a cursor at (500,300) with a 200x100 markform places it at (400,250).

@@ -228,7 +228,7 @@ Partial Public Class MainForm
                 ' The per-shot sound plays only when the interval setting is at least rensoundif.
                 ' The end-of-run sound further down plays regardless.
                 If SettingsManager.Instance.GetValue("renzokukankaku") >= SettingsManager.Instance.GetValue("rensoundif") Then
-                    _soundService.Play(CType(SettingsManager.Instance.GetValue("soundfile"), String))
+                    _soundService.Play(SettingsManager.Instance.GetValue("soundfile"))
 
                 End If
             End If
@@ -249,26 +249,25 @@ Partial Public Class MainForm
             ' The folder, prefix and number are joined directly, so the folder setting needs a
             ' trailing separator. D6 only pads: filename 42 gives "000042", and values past 999999
             ' just grow to seven digits.
-            imgbmp.Save(SettingsManager.Instance.GetValue("renzokufolder") + SettingsManager.Instance.GetValue("settouji") + String.Format("{0:D6}", filename).ToString + ".bmp", Imaging.ImageFormat.Bmp)
+            imgbmp.Save(SettingsManager.Instance.GetValue("renzokufolder") + SettingsManager.Instance.GetValue("settouji") + String.Format("{0:D6}", filename) + ".bmp", Imaging.ImageFormat.Bmp)
         End If
         If SettingsManager.Instance.GetValue("renzokutype") = "JPG形式" Then
             ' No extension is passed here, unlike the other formats.
-            saveJpg.SaveImage(SettingsManager.Instance.GetValue("renzokufolder") + SettingsManager.Instance.GetValue("settouji") + String.Format("{0:D6}", filename).ToString, imgbmp, SettingsManager.Instance.GetValue("jpgquality"))
+            saveJpg.SaveImage(SettingsManager.Instance.GetValue("renzokufolder") + SettingsManager.Instance.GetValue("settouji") + String.Format("{0:D6}", filename), imgbmp, SettingsManager.Instance.GetValue("jpgquality"))
         End If
         If SettingsManager.Instance.GetValue("renzokutype") = "PNG形式" Then
-            imgbmp.Save(SettingsManager.Instance.GetValue("renzokufolder") + SettingsManager.Instance.GetValue("settouji") + String.Format("{0:D6}", filename).ToString + ".png", Imaging.ImageFormat.Png)
+            imgbmp.Save(SettingsManager.Instance.GetValue("renzokufolder") + SettingsManager.Instance.GetValue("settouji") + String.Format("{0:D6}", filename) + ".png", Imaging.ImageFormat.Png)
         End If
         If SettingsManager.Instance.GetValue("renzokutype") = "GIF形式" Then
-            saveGif.saveImgae(SettingsManager.Instance.GetValue("renzokufolder") + SettingsManager.Instance.GetValue("settouji") + String.Format("{0:D6}", filename).ToString + ".gif", imgbmp)
+            saveGif.saveImgae(SettingsManager.Instance.GetValue("renzokufolder") + SettingsManager.Instance.GetValue("settouji") + String.Format("{0:D6}", filename) + ".gif", imgbmp)
         End If
         If SettingsManager.Instance.GetValue("renzokutype") = "TIFF形式" Then
-            imgbmp.Save(SettingsManager.Instance.GetValue("renzokufolder") + SettingsManager.Instance.GetValue("settouji") + String.Format("{0:D6}", filename).ToString + ".tiff", Imaging.ImageFormat.Tiff)
+            imgbmp.Save(SettingsManager.Instance.GetValue("renzokufolder") + SettingsManager.Instance.GetValue("settouji") + String.Format("{0:D6}", filename) + ".tiff", Imaging.ImageFormat.Tiff)
         End If
         imgbmp.Dispose()
         filename += 1
         nokori += 1
         Dim s As Integer
-        s = filename - 1
         ' Only nokori drives the shown count and the stop check. filename only numbers the files.
         s = nokori - 1
         撮影枚数ToolStripMenuItem.Text = "撮影枚数：" + s.ToString + "/" + SettingsManager.Instance.GetValue("renzokukaisu").ToString
@@ -277,7 +276,7 @@ Partial Public Class MainForm
         If s = SettingsManager.Instance.GetValue("renzokukaisu") Then
             Me.連続キャプチャを停止SToolStripMenuItem.PerformClick()
             If SettingsManager.Instance.GetValue("sound") = 1 Then
-                _soundService.Play(CType(SettingsManager.Instance.GetValue("soundfile"), String))
+                _soundService.Play(SettingsManager.Instance.GetValue("soundfile"))
             End If
             If SettingsManager.Instance.GetValue("popup") = 1 Then
                 popupinfo()
@@ -297,7 +296,7 @@ Partial Public Class MainForm
         If SettingsManager.Instance.GetValue("sound") = 1 Then
             If SettingsManager.Instance.GetValue("rensound") = 1 Then
                 If SettingsManager.Instance.GetValue("renzokukankaku") >= SettingsManager.Instance.GetValue("rensoundif") Then
-                    _soundService.Play(CType(SettingsManager.Instance.GetValue("soundfile"), String))
+                    _soundService.Play(SettingsManager.Instance.GetValue("soundfile"))
 
                 End If
             End If
@@ -314,31 +313,30 @@ Partial Public Class MainForm
         End If
         System.IO.Directory.CreateDirectory(SettingsManager.Instance.GetValue("renzokufolder"))
         If SettingsManager.Instance.GetValue("renzokutype") = "BMP形式" Then
-            imgbmp.Save(SettingsManager.Instance.GetValue("renzokufolder") + SettingsManager.Instance.GetValue("settouji") + String.Format("{0:D6}", filename).ToString + ".bmp", Imaging.ImageFormat.Bmp)
+            imgbmp.Save(SettingsManager.Instance.GetValue("renzokufolder") + SettingsManager.Instance.GetValue("settouji") + String.Format("{0:D6}", filename) + ".bmp", Imaging.ImageFormat.Bmp)
         End If
         If SettingsManager.Instance.GetValue("renzokutype") = "JPG形式" Then
-            saveJpg.SaveImage(SettingsManager.Instance.GetValue("renzokufolder") + SettingsManager.Instance.GetValue("settouji") + String.Format("{0:D6}", filename).ToString, imgbmp, SettingsManager.Instance.GetValue("jpgquality"))
+            saveJpg.SaveImage(SettingsManager.Instance.GetValue("renzokufolder") + SettingsManager.Instance.GetValue("settouji") + String.Format("{0:D6}", filename), imgbmp, SettingsManager.Instance.GetValue("jpgquality"))
         End If
         If SettingsManager.Instance.GetValue("renzokutype") = "PNG形式" Then
-            imgbmp.Save(SettingsManager.Instance.GetValue("renzokufolder") + SettingsManager.Instance.GetValue("settouji") + String.Format("{0:D6}", filename).ToString + ".png", Imaging.ImageFormat.Png)
+            imgbmp.Save(SettingsManager.Instance.GetValue("renzokufolder") + SettingsManager.Instance.GetValue("settouji") + String.Format("{0:D6}", filename) + ".png", Imaging.ImageFormat.Png)
         End If
         If SettingsManager.Instance.GetValue("renzokutype") = "GIF形式" Then
-            saveGif.saveImgae(SettingsManager.Instance.GetValue("renzokufolder") + SettingsManager.Instance.GetValue("settouji") + String.Format("{0:D6}", filename).ToString + ".gif", imgbmp)
+            saveGif.saveImgae(SettingsManager.Instance.GetValue("renzokufolder") + SettingsManager.Instance.GetValue("settouji") + String.Format("{0:D6}", filename) + ".gif", imgbmp)
         End If
         If SettingsManager.Instance.GetValue("renzokutype") = "TIFF形式" Then
-            imgbmp.Save(SettingsManager.Instance.GetValue("renzokufolder") + SettingsManager.Instance.GetValue("settouji") + String.Format("{0:D6}", filename).ToString + ".tiff", Imaging.ImageFormat.Tiff)
+            imgbmp.Save(SettingsManager.Instance.GetValue("renzokufolder") + SettingsManager.Instance.GetValue("settouji") + String.Format("{0:D6}", filename) + ".tiff", Imaging.ImageFormat.Tiff)
         End If
         imgbmp.Dispose()
         filename += 1
         nokori += 1
         Dim s As Integer
-        s = filename - 1
         s = nokori - 1
         撮影枚数ToolStripMenuItem.Text = "撮影枚数：" + s.ToString + "/" + SettingsManager.Instance.GetValue("renzokukaisu").ToString
         If s = SettingsManager.Instance.GetValue("renzokukaisu") Then
             Me.連続キャプチャを停止SToolStripMenuItem.PerformClick()
             If SettingsManager.Instance.GetValue("sound") = 1 Then
-                _soundService.Play(CType(SettingsManager.Instance.GetValue("soundfile"), String))
+                _soundService.Play(SettingsManager.Instance.GetValue("soundfile"))
             End If
             If SettingsManager.Instance.GetValue("popup") = 1 Then
                 popupinfo()

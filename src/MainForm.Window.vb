@@ -16,8 +16,6 @@ Partial Public Class MainForm
     End Sub
 
     Private Shared Sub Application_Idle(ByVal sender As Object, ByVal e As EventArgs)
-        Dim pp As System.Diagnostics.Process = System.Diagnostics.Process.GetCurrentProcess()
-        Dim ip As System.IntPtr = pp.MainWindowHandle
         RemoveHandler Application.Idle, AddressOf Application_Idle
     End Sub
 
@@ -214,9 +212,6 @@ Partial Public Class MainForm
         If SettingsManager.Instance.GetValue("activewindow") = 1 Then activationAToolStripMenuItem.Checked = True
         If SettingsManager.Instance.GetValue("cursor") = 0 Then マウスカーソルもキャプチャするMToolStripMenuItem.Checked = False
         If SettingsManager.Instance.GetValue("activewindow") = 0 Then activationAToolStripMenuItem.Checked = False
-
-        Dim pp As System.Diagnostics.Process = System.Diagnostics.Process.GetCurrentProcess()
-        Dim ip As System.IntPtr = pp.MainWindowHandle
 
         AppStateStore.WindowHandle = Me.Handle
 
@@ -474,9 +469,6 @@ Partial Public Class MainForm
         ' updated because the old one is no longer valid.
         If SettingsManager.Instance.GetValue("rehandle") = 1 Then
             Me.RecreateHandle()
-
-            Dim pp As System.Diagnostics.Process = System.Diagnostics.Process.GetCurrentProcess()
-            Dim ip As System.IntPtr = pp.MainWindowHandle
             AppStateStore.WindowHandle = Me.Handle
         End If
     End Sub
@@ -489,8 +481,6 @@ Partial Public Class MainForm
             ' never on every size step and never when minimizing.
             If i <> Me.WindowState And Me.WindowState <> FormWindowState.Minimized Then
                 Me.RecreateHandle()
-                Dim pp As System.Diagnostics.Process = System.Diagnostics.Process.GetCurrentProcess()
-                Dim ip As System.IntPtr = pp.MainWindowHandle
                 AppStateStore.WindowHandle = Me.Handle
                 i = Me.WindowState
             End If

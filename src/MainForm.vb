@@ -1,4 +1,3 @@
-Imports valrevo.MainForm.userSetting
 Imports System.Drawing
 Imports System.Runtime.InteropServices
 Imports System.Drawing.Imaging

@@ -31,7 +31,6 @@ Public Class ScreenCaptureService
         Dim g2 As Graphics = Graphics.FromImage(r)
         If _cursorOn() Then
             Dim cp As Point
-            cp = Cursor.Position
             cp = Panel1.PointToClient(Cursor.Position)
             Dim x As New Rectangle
 
@@ -77,7 +76,6 @@ Public Class ScreenCaptureService
         Dim g2 As Graphics = Graphics.FromImage(r2)
         If _cursorOn() Then
             Dim cp As Point
-            cp = Cursor.Position
             ' The cursor is made panel-relative because the cropped image starts at the panel's
             ' top-left corner.
             cp = Panel1.PointToClient(Cursor.Position)

@@ -120,9 +120,7 @@ Public Class ServerService
 
     Public Function base64Encode(filename As String) As String
         Dim b As Byte() = System.IO.File.ReadAllBytes(filename)
-        Dim s As String = Convert.ToBase64String(b)
-
-        Return s
+        Return Convert.ToBase64String(b)
     End Function
 
     ''' <summary>

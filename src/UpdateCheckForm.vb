@@ -39,7 +39,7 @@ Public Class UpdateCheckForm
                 System.Text.Encoding.GetEncoding(
                 "shift_jis")
 
-            Dim postData As String = "client=" & System.Web.HttpUtility.UrlEncode(fv.FileVersion.ToString, enc)
+            Dim postData As String = "client=" & System.Web.HttpUtility.UrlEncode(fv.FileVersion, enc)
 
             Dim send As Byte() = enc.GetBytes(postData)
 
