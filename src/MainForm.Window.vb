@@ -230,18 +230,17 @@ Partial Public Class MainForm
     End Sub
 
     Protected Overrides Sub WndProc(ByRef m As Message)
-        Const WM_HOTKEY As Integer = &H312
         ' WParam carries the ID the hotkey was registered under. IDs other than 9001 to 9004 do
         ' nothing here.
-        If m.Msg = WM_HOTKEY Then
+        If m.Msg = HotkeyManager.WM_HOTKEY Then
             Select Case m.WParam.ToInt32()
-                Case 9001
+                Case HotkeyManager.ID_HK_AREA
                     範囲内をキャプチャRToolStripMenuItem.PerformClick()
-                Case 9002
+                Case HotkeyManager.ID_HK_RENAREA
                     連続キャプチャEToolStripMenuItem.PerformClick()
-                Case 9003
+                Case HotkeyManager.ID_HK_DESK
                     デスクトップ全体をキャプチャDToolStripMenuItem.PerformClick()
-                Case 9004
+                Case HotkeyManager.ID_HK_REND
                     デスクトップ全体を連続キャプチャToolStripMenuItem.PerformClick()
             End Select
         End If
