@@ -116,7 +116,7 @@ Partial Public Class MainForm
                         capture.Save(saveFolder + fileName + ".png", Imaging.ImageFormat.Png)
                     End If
                     If SettingsManager.Instance.GetValue("defaulttype") = "GIF形式" Then
-                        saveGif.saveImgae(saveFolder + fileName + ".gif", capture)
+                        saveGif.SaveImage(saveFolder + fileName + ".gif", capture)
                     End If
                     If SettingsManager.Instance.GetValue("defaulttype") = "TIFF形式" Then
                         capture.Save(saveFolder + fileName + ".tiff", Imaging.ImageFormat.Tiff)
@@ -241,7 +241,7 @@ Partial Public Class MainForm
                         capture.Save(saveFolder + fileName + ".png", Imaging.ImageFormat.Png)
                     End If
                     If SettingsManager.Instance.GetValue("defaulttype") = "GIF形式" Then
-                        saveGif.saveImgae(saveFolder + fileName + ".gif", capture)
+                        saveGif.SaveImage(saveFolder + fileName + ".gif", capture)
                     End If
                     If SettingsManager.Instance.GetValue("defaulttype") = "TIFF形式" Then
                         capture.Save(saveFolder + fileName + ".tiff", Imaging.ImageFormat.Tiff)
@@ -337,7 +337,7 @@ Partial Public Class MainForm
                         capture.Save(saveFolder + fileName + ".png", Imaging.ImageFormat.Png)
                     End If
                     If SettingsManager.Instance.GetValue("defaulttype") = "GIF形式" Then
-                        saveGif.saveImgae(saveFolder + fileName + ".gif", capture)
+                        saveGif.SaveImage(saveFolder + fileName + ".gif", capture)
                     End If
                     If SettingsManager.Instance.GetValue("defaulttype") = "TIFF形式" Then
                         capture.Save(saveFolder + fileName + ".tiff", Imaging.ImageFormat.Tiff)

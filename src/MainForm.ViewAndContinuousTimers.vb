@@ -253,13 +253,13 @@ Partial Public Class MainForm
         End If
         If SettingsManager.Instance.GetValue("renzokutype") = "JPG形式" Then
             ' No extension is passed here, unlike the other formats.
-            saveJpg.SaveImage(SettingsManager.Instance.GetValue("renzokufolder") + SettingsManager.Instance.GetValue("settouji") + String.Format("{0:D6}", filename), imgbmp, SettingsManager.Instance.GetValue("jpgquality"))
+            SaveJpg.SaveImage(SettingsManager.Instance.GetValue("renzokufolder") + SettingsManager.Instance.GetValue("settouji") + String.Format("{0:D6}", filename), imgbmp, SettingsManager.Instance.GetValue("jpgquality"))
         End If
         If SettingsManager.Instance.GetValue("renzokutype") = "PNG形式" Then
             imgbmp.Save(SettingsManager.Instance.GetValue("renzokufolder") + SettingsManager.Instance.GetValue("settouji") + String.Format("{0:D6}", filename) + ".png", Imaging.ImageFormat.Png)
         End If
         If SettingsManager.Instance.GetValue("renzokutype") = "GIF形式" Then
-            saveGif.saveImgae(SettingsManager.Instance.GetValue("renzokufolder") + SettingsManager.Instance.GetValue("settouji") + String.Format("{0:D6}", filename) + ".gif", imgbmp)
+            saveGif.SaveImage(SettingsManager.Instance.GetValue("renzokufolder") + SettingsManager.Instance.GetValue("settouji") + String.Format("{0:D6}", filename) + ".gif", imgbmp)
         End If
         If SettingsManager.Instance.GetValue("renzokutype") = "TIFF形式" Then
             imgbmp.Save(SettingsManager.Instance.GetValue("renzokufolder") + SettingsManager.Instance.GetValue("settouji") + String.Format("{0:D6}", filename) + ".tiff", Imaging.ImageFormat.Tiff)
@@ -316,13 +316,13 @@ Partial Public Class MainForm
             imgbmp.Save(SettingsManager.Instance.GetValue("renzokufolder") + SettingsManager.Instance.GetValue("settouji") + String.Format("{0:D6}", filename) + ".bmp", Imaging.ImageFormat.Bmp)
         End If
         If SettingsManager.Instance.GetValue("renzokutype") = "JPG形式" Then
-            saveJpg.SaveImage(SettingsManager.Instance.GetValue("renzokufolder") + SettingsManager.Instance.GetValue("settouji") + String.Format("{0:D6}", filename), imgbmp, SettingsManager.Instance.GetValue("jpgquality"))
+            SaveJpg.SaveImage(SettingsManager.Instance.GetValue("renzokufolder") + SettingsManager.Instance.GetValue("settouji") + String.Format("{0:D6}", filename), imgbmp, SettingsManager.Instance.GetValue("jpgquality"))
         End If
         If SettingsManager.Instance.GetValue("renzokutype") = "PNG形式" Then
             imgbmp.Save(SettingsManager.Instance.GetValue("renzokufolder") + SettingsManager.Instance.GetValue("settouji") + String.Format("{0:D6}", filename) + ".png", Imaging.ImageFormat.Png)
         End If
         If SettingsManager.Instance.GetValue("renzokutype") = "GIF形式" Then
-            saveGif.saveImgae(SettingsManager.Instance.GetValue("renzokufolder") + SettingsManager.Instance.GetValue("settouji") + String.Format("{0:D6}", filename) + ".gif", imgbmp)
+            saveGif.SaveImage(SettingsManager.Instance.GetValue("renzokufolder") + SettingsManager.Instance.GetValue("settouji") + String.Format("{0:D6}", filename) + ".gif", imgbmp)
         End If
         If SettingsManager.Instance.GetValue("renzokutype") = "TIFF形式" Then
             imgbmp.Save(SettingsManager.Instance.GetValue("renzokufolder") + SettingsManager.Instance.GetValue("settouji") + String.Format("{0:D6}", filename) + ".tiff", Imaging.ImageFormat.Tiff)

@@ -33,7 +33,7 @@ Public Class picsave
             Case 1 : PictureBox1.Image.Save(path, Imaging.ImageFormat.Png)
             Case 2 : SaveJpg.SaveImage(IO.Path.ChangeExtension(path, Nothing), PictureBox1.Image, SettingsManager.Instance.GetValue("jpgquality"))
             Case 3 : PictureBox1.Image.Save(path, Imaging.ImageFormat.Bmp)
-            Case 4 : saveGif.saveImgae(path, PictureBox1.Image)
+            Case 4 : saveGif.SaveImage(path, PictureBox1.Image)
             Case 5 : PictureBox1.Image.Save(path, Imaging.ImageFormat.Tiff)
         End Select
     End Sub

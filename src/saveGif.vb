@@ -1,5 +1,5 @@
 Public Module saveGif
-    Public Sub saveImgae(ByVal path As String, ByVal image As Image)
+    Public Sub SaveImage(ByVal path As String, ByVal image As Image)
         image.Save(path, Imaging.ImageFormat.Gif)
     End Sub
 End Module
