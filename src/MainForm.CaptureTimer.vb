@@ -360,7 +360,7 @@ Partial Public Class MainForm
     ''' As with settings, the next click shows a new instance.
     ''' </summary>
     Private Sub バージョン情報AToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles バージョン情報AToolStripMenuItem.Click
-        vesion.ShowDialog()
-        vesion.Dispose()
+        VersionForm.ShowDialog()
+        VersionForm.Dispose()
     End Sub
 End Class

@@ -1,6 +1,6 @@
-Public Class vesion
+Public Class VersionForm
 
-    Private Sub vesion_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub VersionForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         UITheme.Apply(Me)
         Me.Icon = My.Resources.madoico
         Label2.Text = "バージョン " & My.Application.Info.Version.ToString()
