@@ -338,21 +338,21 @@ Partial Public Class MainForm
 
     Public Sub changeSettingInfo()
         NotifyIcon1.BalloonTipIcon = ToolTipIcon.Info
-        Dim infinfo As String
-        Dim info2 As String
+        Dim clipboardInfo As String
+        Dim autosaveInfo As String
         If SettingsManager.Instance.GetIntValue("clpcopy") = 1 Then
-            infinfo = "■クリップボードにコピーする"
+            clipboardInfo = "■クリップボードにコピーする"
         Else
-            infinfo = "■クリップボードにコピーしない"
+            clipboardInfo = "■クリップボードにコピーしない"
         End If
         If SettingsManager.Instance.GetIntValue("autosave") = 1 Then
-            info2 = "■自動保存する"
+            autosaveInfo = "■自動保存する"
         Else
-            info2 = "■自動保存しない"
+            autosaveInfo = "■自動保存しない"
         End If
 
         NotifyIcon1.BalloonTipTitle = "窓フォト"
-        NotifyIcon1.BalloonTipText = infinfo + vbCrLf + info2
+        NotifyIcon1.BalloonTipText = clipboardInfo + vbCrLf + autosaveInfo
         ' The balloon is asked to stay for 3000 ms.
         NotifyIcon1.ShowBalloonTip(3000)
     End Sub

@@ -1,9 +1,9 @@
 Public Class TwitterPostForm
     Private Sub LinkLabel3_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel3.LinkClicked
-        Dim tfa = New SettingsForm()
-        tfa.Show()
-        tfa.ServerSetting()
-        tfa.Button7.PerformClick()
+        Dim sf = New SettingsForm()
+        sf.Show()
+        sf.ServerSetting()
+        sf.Button7.PerformClick()
     End Sub
 
     Private Sub TextBox5_TextChanged(sender As Object, e As EventArgs) Handles TextBox5.TextChanged

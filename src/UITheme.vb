@@ -96,7 +96,7 @@ Public Module UITheme
         ' ========================================================
         ' 破壊的操作・キャンセル操作は、既定の配色のままにする
         ' ========================================================
-        Dim NeutralKeywords() As String = {
+        Dim neutralKeywords() As String = {
             "ない", "しない", "キャンセル", "Cancel", "閉じる", "戻る", "いいえ", "中止"
         }
 
@@ -104,7 +104,7 @@ Public Module UITheme
         ' しない, so it keeps the neutral look. Matching is ordinal and case-sensitive: "cancel" or
         ' "ok" would not match. Empty text matches nothing and stays neutral.
         Dim isNeutral As Boolean = False
-        For Each kw As String In NeutralKeywords
+        For Each kw As String In neutralKeywords
             If btn.Text.Contains(kw) Then
                 isNeutral = True
                 Exit For

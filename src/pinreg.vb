@@ -5,14 +5,14 @@ Public Class pinreg
         ' when a default name is used, so typed names never use up a number.
         Static n As Integer = 1
 
-        Dim mypn As String = TextBox1.Text
-        If mypn = "" Then   '名前のないときは、自動的に名前をつける
-            mypn = "ピン" & n
+        Dim pinName As String = TextBox1.Text
+        If pinName = "" Then   '名前のないときは、自動的に名前をつける
+            pinName = "ピン" & n
             n = n + 1
         End If
 
         Dim lvi As New ListViewItem    '窓フォトからロケーションとサイズを取り出す
-        lvi.Text = mypn
+        lvi.Text = pinName
         ' Subitems go in the order X, Y, width, height; the pin list reads them by this position.
         lvi.SubItems.Add(MainForm.DesktopLocation.X.ToString)
         lvi.SubItems.Add(MainForm.DesktopLocation.Y.ToString)

@@ -14,8 +14,8 @@ Public Class webcap
         End If
         Me.Label2.Text = "しばらくお待ちください"
         ' With both sizes empty, the full page is captured at its natural size.
-        Dim hoge As Image = Me.GetBitmapFromWeb(Me.TextBox1.Text, New Size, New Size)
-        If hoge Is Nothing Then
+        Dim pageImage As Image = Me.GetBitmapFromWeb(Me.TextBox1.Text, New Size, New Size)
+        If pageImage Is Nothing Then
             Me.Label2.Text = ""
             MessageBox.Show("ページを取得できませんでした。", "窓フォト", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
@@ -25,8 +25,8 @@ Public Class webcap
         ' "screen7145.bmp".
         Dim fileFullName As String = folddirectory & "\" & "screen" & TimeOfDay.Second.ToString & TimeOfDay.Hour.ToString & TimeOfDay.Minute.ToString & ".bmp"
         AppStateStore.TempFilePath = fileFullName
-        hoge.Save(fileFullName, System.Drawing.Imaging.ImageFormat.Bmp)
-        hoge.Dispose()
+        pageImage.Save(fileFullName, System.Drawing.Imaging.ImageFormat.Bmp)
+        pageImage.Dispose()
         ' Image.FromFile keeps the file locked while the picture box holds the image.
         picsave.PictureBox1.Image = Image.FromFile(fileFullName)
         Me.Label2.Text = ""
