@@ -282,16 +282,16 @@ Partial Public Class Form1
         End If
 
 
-        ' Form.ActiveForm is Nothing while another application has focus. flg resets then, so the
-        ' helper windows are raised again the next time this form is activated.
+        ' Form.ActiveForm is Nothing while another application has focus. companionsRaised resets
+        ' then, so the helper windows are raised again the next time this form is activated.
         If Form.ActiveForm IsNot Nothing Then
 
             ' A Form's ToString begins with its full type name, so this matches only while this
             ' form is the active one.
             If Form.ActiveForm.ToString.Contains("valrevo.Form1") = True Then
-                ' flg stops a loop. Me.Activate keeps this form active, and without the flag every
-                ' tick would reactivate all helpers again.
-                If flg = False Then
+                ' companionsRaised stops a loop. Me.Activate keeps this form active, and without the
+                ' flag every tick would reactivate all helpers again.
+                If companionsRaised = False Then
                     If 窓フォトコントローラCToolStripMenuItem.Checked = True Then
                         contr.Activate()
                     End If
@@ -305,11 +305,11 @@ Partial Public Class Form1
                     ' to the front while focus ends on the main window.
                     Me.Activate()
 
-                    flg = True
+                    companionsRaised = True
                 End If
             End If
         Else
-            flg = False
+            companionsRaised = False
         End If
 
     End Sub

@@ -62,7 +62,7 @@ Partial Public Class Form1
     ''' No type is given, so these are Object and start as Nothing.
     ''' </summary>
     Dim transedflg
-    Dim flg
+    Dim companionsRaised
 
     'Windows フォーム デザイナーで必要です。
     Private components As System.ComponentModel.IContainer

@@ -6,7 +6,7 @@ Partial Public Class MainForm
     ''' False. The first tick therefore acts as if the window is not yet transparent.
     ''' </summary>
     Private transedflg As Object
-    Dim flg As Object
+    Dim companionsRaised As Object
 
     'Windows フォーム デザイナーで必要です。
 
@@ -281,13 +281,13 @@ Partial Public Class MainForm
             End If
         End If
 
-        ' flg lets the companion windows be raised once each time this form becomes active. It
-        ' resets only when no form of this application is active.
+        ' companionsRaised lets the companion windows be raised once each time this form becomes
+        ' active. It resets only when no form of this application is active.
         If Form.ActiveForm IsNot Nothing Then
             ' Form.ToString starts with the full type name, so this matches any MainForm instance
             ' whatever its caption.
             If Form.ActiveForm.ToString.Contains("valrevo.MainForm") Then
-                If flg = False Then
+                If companionsRaised = False Then
                     If 窓フォトコントローラCToolStripMenuItem.Checked Then
                         ControlPanelForm.Activate()
                     End If
@@ -303,11 +303,11 @@ Partial Public Class MainForm
                     ' Activated last so this form ends up in front of the companions it just
                     ' raised.
                     Me.Activate()
-                    flg = True
+                    companionsRaised = True
                 End If
             End If
         Else
-            flg = False
+            companionsRaised = False
         End If
 
     End Sub

@@ -473,15 +473,15 @@ Partial Public Class MainForm
     End Sub
 
     '座標表示
-    Dim i As String
+    Dim lastWindowState As String
     Private Sub MainForm_SizeChanged(sender As Object, e As System.EventArgs) Handles MyBase.SizeChanged
         If SettingsManager.Instance.GetValue("rehandle") = 1 Then
-            ' i holds the last window state, so the handle is rebuilt only when the state changes,
-            ' never on every size step and never when minimizing.
-            If i <> Me.WindowState And Me.WindowState <> FormWindowState.Minimized Then
+            ' The handle is rebuilt only when the window state differs from lastWindowState, never
+            ' on every size step and never when minimizing.
+            If lastWindowState <> Me.WindowState And Me.WindowState <> FormWindowState.Minimized Then
                 Me.RecreateHandle()
                 AppStateStore.WindowHandle = Me.Handle
-                i = Me.WindowState
+                lastWindowState = Me.WindowState
             End If
         End If
         Dim myRect As Rectangle = Panel1.RectangleToScreen(Panel1.ClientRectangle)
