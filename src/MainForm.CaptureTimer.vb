@@ -85,8 +85,8 @@ Partial Public Class MainForm
                 ' are both on.
                 If SettingsManager.Instance.GetValue("autoserver") = 1 And (SettingsManager.Instance.GetValue("autosave") = 1 Or (SettingsManager.Instance.GetValue("clpcopy") = 1 And SettingsManager.Instance.GetValue("showsdialog") = 1)) Then
                     Dim serv As ServerService = New ServerService
-                    Dim address As String = SettingsManager.Instance.GetValue("AutoServerPublic")
-                    serv.imageUpload(capture, fileName, address)
+                    Dim publicFlag As String = SettingsManager.Instance.GetValue("AutoServerPublic")
+                    serv.imageUpload(capture, fileName, publicFlag)
                     If Not SettingsManager.Instance.GetValue("TweetWindow") = "0" Then
                         TwitterPostForm.PictureBox1.Image = capture
                         TwitterPostForm.Show()
@@ -220,8 +220,8 @@ Partial Public Class MainForm
 
                 If SettingsManager.Instance.GetValue("autoserver") = 1 And (SettingsManager.Instance.GetValue("autosave") = 1 Or (SettingsManager.Instance.GetValue("clpcopy") = 1 And SettingsManager.Instance.GetValue("showsdialog") = 1)) Then
                     Dim serv As ServerService = New ServerService
-                    Dim address As String = SettingsManager.Instance.GetValue("AutoServerPublic")
-                    serv.imageUpload(capture, fileName, address)
+                    Dim publicFlag As String = SettingsManager.Instance.GetValue("AutoServerPublic")
+                    serv.imageUpload(capture, fileName, publicFlag)
                     If Not SettingsManager.Instance.GetValue("TweetWindow") = "0" Then
                         TwitterPostForm.PictureBox1.Image = capture
                         TwitterPostForm.Show()
@@ -314,8 +314,8 @@ Partial Public Class MainForm
                 End If
                 If SettingsManager.Instance.GetValue("autoserver") = 1 And (SettingsManager.Instance.GetValue("autosave") = 1 Or (SettingsManager.Instance.GetValue("clpcopy") = 1 And SettingsManager.Instance.GetValue("showsdialog") = 1)) Then
                     Dim serv As ServerService = New ServerService
-                    Dim address As String = SettingsManager.Instance.GetValue("AutoServerPublic")
-                    serv.imageUpload(capture, fileName, address)
+                    Dim publicFlag As String = SettingsManager.Instance.GetValue("AutoServerPublic")
+                    serv.imageUpload(capture, fileName, publicFlag)
                     If Not SettingsManager.Instance.GetValue("TweetWindow") = "0" Then
                         TwitterPostForm.PictureBox1.Image = capture
                         TwitterPostForm.Show()

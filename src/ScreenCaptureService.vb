@@ -32,12 +32,12 @@ Public Class ScreenCaptureService
         If _cursorOn() Then
             Dim cp As Point
             cp = Panel1.PointToClient(Cursor.Position)
-            Dim x As New Rectangle
+            Dim cursorRect As New Rectangle
 
-            x.X = cp.X
-            x.Y = cp.Y
+            cursorRect.X = cp.X
+            cursorRect.Y = cp.Y
             ' Cursors.Default draws the standard arrow, not the cursor shape currently on screen.
-            Cursors.Default.Draw(g2, x)
+            Cursors.Default.Draw(g2, cursorRect)
 
         End If
         g2.Dispose()
@@ -79,11 +79,11 @@ Public Class ScreenCaptureService
             ' The cursor is made panel-relative because the cropped image starts at the panel's
             ' top-left corner.
             cp = Panel1.PointToClient(Cursor.Position)
-            Dim x As New Rectangle
+            Dim cursorRect As New Rectangle
 
-            x.X = cp.X
-            x.Y = cp.Y
-            Cursors.Default.Draw(g2, x)
+            cursorRect.X = cp.X
+            cursorRect.Y = cp.Y
+            Cursors.Default.Draw(g2, cursorRect)
 
         End If
         g.Dispose()
@@ -118,11 +118,11 @@ Public Class ScreenCaptureService
             ' 0,0, which is also where the bitmap starts.
             cp = Cursor.Position
 
-            Dim x As New Rectangle
+            Dim cursorRect As New Rectangle
 
-            x.X = cp.X
-            x.Y = cp.Y
-            Cursors.Default.Draw(g2, x)
+            cursorRect.X = cp.X
+            cursorRect.Y = cp.Y
+            Cursors.Default.Draw(g2, cursorRect)
 
         End If
     End Sub

@@ -375,7 +375,7 @@ Partial Public Class SettingsForm
         TextBox5.Text = SettingsManager.Instance.GetValue("renzokukaisu")
 
         ' Net rule: CheckBox7 is enabled only when CheckBox6 is checked and CheckBox8 is not. The
-        ' block at 418 runs last and overrides 414 whenever CheckBox6 is checked. For example,
+        ' third block runs last and overrides the second whenever CheckBox6 is checked. For example,
         ' clpcopy 1 with autosave 0 enables it, and clpcopy 1 with autosave 2 disables it.
         If CheckBox6.Checked = False Then
             CheckBox7.Enabled = False
