@@ -3,13 +3,8 @@ Partial Public Class MainForm
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
-        Dim myHandle As IntPtr
-        Dim myProc As Process
         Dim wHandle As IntPtr
         Dim rect As New NativeMethods.RECT
-
-        myProc = Process.GetCurrentProcess()
-        myHandle = myProc.MainWindowHandle  '窓フォトのウィンドウハンドルを取得
 
         ' This is refreshed on every tick because the form's handle changes whenever the window is
         ' recreated, for example after ShowInTaskbar is set.
